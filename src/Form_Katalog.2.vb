@@ -1,0 +1,137 @@
+Partial Public Class Form_Katalog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Auswahl_Bauteil_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Auswahl_Bauteil_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Auswahl_Bauteil_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Auswahl_Bauteil_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TextBox_Laenge As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Bezeichnung As System.Windows.Forms.TextBox
+
+    ''' <summary>
+    ''' Zero takes the entry into the first free slot; one overwrites the slot already held in
+    ''' VB_Bauteil_Nr.
+    ''' </summary>
+    Dim VB_Bauteil_Typ As Single
+    Dim VB_Bauteil_Nr As Single
+    Dim VB_Bauteil_Phi As Single
+    Dim VB_Verzeichnis_WB As String
+
+    Private Sub ButtonUebernahme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim i As Single
+        Dim Typ As Single
+
+        Select Case VB_Allgemein.Hersteller
+            Case 9
+                'In Solar-Computer Excel wird keine Bauteillänge benötigt
+            Case Else
+                ' OrElse keeps CSng from running on non-numeric text. Both message buttons end
+                ' here and nothing is taken over.
+                If Not IsNumeric(TextBox_Laenge.Text) OrElse CSng(TextBox_Laenge.Text) = 0 Then
+                    MsgBox("Bitte geben Sie eine Bauteillänge ein.", MsgBoxStyle.OkCancel, "Achtung!!")
+                    ' Index 2 is the third tab, the one with the length box.
+                    Me.TabControl1.SelectTab(2)
+                    Me.TextBox_Laenge.SelectAll()
+                    Exit Sub
+                End If
+
+        End Select
+
+        Typ = VB_Bauteil_Typ
+
+        Select Case Typ
+                    Case 0:
+                        ' A slot is free while its ID is empty, and slot 0 is never used. If all
+                        ' 100 are taken, VB_Bauteil_Nr keeps its old value and that slot is
+                        ' overwritten.
+                        For i = 1 To 100
+                            If VB_Bauteil_WB(i).ID = "" Then
+                                VB_Bauteil_Nr = i
+                                Exit For
+                            End If
+                        Next
+
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Bezeichnung = TextBox_Bezeichnung.Text
+                        ' After the check above, non-numeric text only gets here for Hersteller 9
+                        ' and is stored as 0.
+                        If Not IsNumeric(TextBox_Laenge.Text) Then
+                            VB_Bauteil_WB(VB_Bauteil_Nr).Laenge = 0
+                        Else
+                            VB_Bauteil_WB(VB_Bauteil_Nr).Laenge = TextBox_Laenge.Text
+                        End If
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Phi = VB_Bauteil_Phi
+                        VB_Bauteil_WB(VB_Bauteil_Nr).ID = VB_Verzeichnis_WB
+                        ' SelectedIndex is -1 for a box with nothing selected.
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl1 = Auswahl_Bauteil_1.SelectedIndex
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl2 = Auswahl_Bauteil_2.SelectedIndex
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl3 = Auswahl_Bauteil_3.SelectedIndex
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl4 = Auswahl_Bauteil_4.SelectedIndex
+                    Case 1:
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Bezeichnung = TextBox_Bezeichnung.Text
+                        If Not IsNumeric(TextBox_Laenge.Text) Then
+                            VB_Bauteil_WB(VB_Bauteil_Nr).Laenge = 0
+                        Else
+                            VB_Bauteil_WB(VB_Bauteil_Nr).Laenge = TextBox_Laenge.Text
+                        End If
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Phi = VB_Bauteil_Phi
+                        VB_Bauteil_WB(VB_Bauteil_Nr).ID = VB_Verzeichnis_WB
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl1 = Auswahl_Bauteil_1.SelectedIndex
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl2 = Auswahl_Bauteil_2.SelectedIndex
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl3 = Auswahl_Bauteil_3.SelectedIndex
+                        VB_Bauteil_WB(VB_Bauteil_Nr).Auswahl4 = Auswahl_Bauteil_4.SelectedIndex
+                End Select
+
+        ' The project is saved before the summary form is shown and this form closes.
+        Select Case VB_Allgemein.Hersteller
+            Case 9
+                Form_Zentrale.Save_Projekt_Solar_Computer()
+        End Select
+
+        Form_Zusammenstellung.MdiParent = Form_Zentrale
+        Form_Zusammenstellung.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub TextBox_Laenge_KeyPress(ByVal sender As Object, _
+         ByVal e As System.Windows.Forms.KeyPressEventArgs)
+
+        ' sender is late-bound and must be a TextBox.
+        With sender
+
+            ' Comma and full stop both count as the decimal separator. An empty or fully selected
+            ' box gets "0," instead, and a second separator key is dropped once a comma is
+            ' present. Anywhere else the key goes in as typed.
+            If Asc(e.KeyChar) = 44 Or Asc(e.KeyChar) = 46 Then
+
+                If InStr(.Text, ",") < 1 Then
+
+                    If .TextLength = 0 Or .SelectionLength = .TextLength Then
+
+                        If .SelectionLength > 0 Then .Text = ""
+
+                        .AppendText("0,")
+
+                        e.Handled = True
+
+                    End If
+
+                Else
+
+                    e.Handled = True
+
+                End If
+
+            ElseIf Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57 Or _
+                        Asc(e.KeyChar) = 8) Then
+
+                e.Handled = True
+
+            End If
+
+        End With
+
+    End Sub
+
+
+End Class
