@@ -1,4 +1,4 @@
-Public NotInheritable Class Form_SplashScreen
+Public Class Form_SplashScreen
 
     Private Sub SplashScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click
         Me.Close()
