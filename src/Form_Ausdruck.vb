@@ -722,16 +722,16 @@ Public Class Form_Ausdruck
 
 
                     'Zeichnungsbilder einfügen
-                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(xBaustoffe_Vorlage_Pfad & "\" & "Bild-2.gif"), 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
+                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-2.gif")), 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
                     ' Layout grid: a large drawing at 80–200 × 50–162 mm, then three 60 × 56 mm
                     ' panels at 162–218 mm. From left to right these hold Bild-1, the material
                     ' text and Bild-3.
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
 
-                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(xBaustoffe_Vorlage_Pfad & "\" & "Bild-1.gif"), 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
+                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-1.gif")), 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
 
-                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(xBaustoffe_Vorlage_Pfad & "\" & "Bild-3.gif"), 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
+                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-3.gif")), 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
 
                     'Baustoffvorlage links oben einfügen

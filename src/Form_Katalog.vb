@@ -129,9 +129,9 @@ Partial Public Class Form_Katalog
             ' An empty Bauteil entry means the detail has no alternative pictures. PictureBox1
             ' shows Bild-2 and PictureBox2 shows Bild-1, so file numbers and box numbers are
             ' crossed.
-            PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2.gif")
-            PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1.gif")
-            PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3.gif")
+            PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
+            PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
+            PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3.gif"))
         End If
 
 
@@ -143,52 +143,52 @@ Partial Public Class Form_Katalog
             If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_1.SelectedIndex + 1).ToString, "0").ToString = "1" Then
                 ' Bitmap.FromFile keeps each gif open while its image exists, so the files stay
                 ' locked while shown.
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1-2.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3-2.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
             Else
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3.gif"))
             End If
         End If
 
 
         If VarDateiname = "2" Then
             If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_2.SelectedIndex + 1).ToString, "0").ToString = "1" Then
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1-2.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3-2.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
             Else
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3.gif"))
             End If
         End If
 
 
         If VarDateiname = "3" Then
             If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_3.SelectedIndex + 1).ToString, "0").ToString = "1" Then
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1-2.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3-2.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
             Else
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3.gif"))
             End If
         End If
 
 
         If VarDateiname = "4" Then
             If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_4.SelectedIndex + 1).ToString, "0").ToString = "1" Then
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2-2.gif")
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1-2.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3-2.gif")
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
             Else
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-2.gif")
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-1.gif")
-                PictureBox3.Image = System.Drawing.Bitmap.FromFile(VarVerzeichnis & "\Bild-3.gif")
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
+                PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3.gif"))
             End If
         End If
 

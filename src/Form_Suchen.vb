@@ -349,7 +349,7 @@ Public Class Form_Suchen
             Merker = My.Application.Info.DirectoryPath & "\Daten\DIN\" & AnzahlVerzeichnis
 
             'Vorschaubild laden 0 kleines Symbolbild 2=Bild
-            PictureBox.Image = System.Drawing.Image.FromFile(Merker & "\Bild-2.gif")
+            PictureBox.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(Merker & "\Bild-2.gif"))
 
             'Anzahl der Möglichen Varianten Berechnen
             SammelVariable = _

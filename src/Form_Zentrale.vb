@@ -124,42 +124,42 @@ Public Class Form_Zentrale
             Case 1
                 ' Image.FromFile throws if the picture is missing. The exception reaches the Catch
                 ' in Form_Zentrale_Load and skips the remaining start steps.
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg"))
                 VB_Allgemein.ProgrammLabel = "Wärmebrückenkatalog 2009 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = ""
                 Me.Text = "Wärmebrückenkatalog 2009 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
                 VB_Allgemein.Copyright = "EVSARIO GmbH"
                 StatusLabel_Copyright.Text = VB_Allgemein.Copyright
             Case 2
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg"))
                 VB_Allgemein.ProgrammLabel = "Wärmebrückenkatalog 2009 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = "CALNETRA Deutschland GmbH"
                 Me.Text = "Wärmebrückenkatalog 2009 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
                 VB_Allgemein.Copyright = "EVSARIO GmbH"
                 StatusLabel_Copyright.Text = VB_Allgemein.Copyright
             Case 3
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-2.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-2.jpg"))
                 VB_Allgemein.ProgrammLabel = "Wärmebrückenkatalog 2007 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = "Musterverband Baustoffe"
                 Me.Text = "Wärmebrückenkatalog 2007 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
                 VB_Allgemein.Copyright = "EVSARIO GmbH"
                 StatusLabel_Copyright.Text = VB_Allgemein.Copyright
             Case 4
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-3.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-3.jpg"))
                 VB_Allgemein.ProgrammLabel = "Digitaler Wärmebrückenkatalog 2007 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = "Fachbuchhaus Musterstadt"
                 Me.Text = "Digitaler Wärmebrückenkatalog 2007 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
                 VB_Allgemein.Copyright = "EVSARIO GmbH"
                 StatusLabel_Copyright.Text = VB_Allgemein.Copyright
             Case 5
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg"))
                 VB_Allgemein.ProgrammLabel = "QUADANOR Wärmebrückenkatalog 2010 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = "QUADANOR Software GmbH"
                 Me.Text = "QUADANOR Wärmebrückenkatalog 2010 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
                 VB_Allgemein.Copyright = "QUADANOR Software GmbH"
                 StatusLabel_Copyright.Text = VB_Allgemein.Copyright
             Case 6
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg"))
                 VB_Allgemein.ProgrammLabel = "EVA Wärmebrückenkatalog 2010 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = "Planungsbüro Beispiel"
                 Me.Text = "EVA Wärmebrückenkatalog 2010 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
@@ -170,7 +170,7 @@ Public Class Form_Zentrale
             Case 8
                 Exit Sub
             Case 9
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg")
+                Me.BackgroundImage = Image.FromFile(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\Daten\Bild-0.jpg"))
                 VB_Allgemein.ProgrammLabel = "Musterfirma-Wärmebrückenkatalog 2008 [ DIN 4108 Bbl 2: 2006-03 ]"
                 VB_Allgemein.HerstellerLabel = "Musterfirma Software AG"
                 Me.Text = "Musterfirma-Wärmebrückenkatalog 2008 [ DIN 4108 Bbl 2: 2006-03 ] - Anzahl WB: " & VB_Allgemein.Anzahl_WB & " - " & VB_Allgemein.Landesnamen & ""
@@ -933,7 +933,7 @@ Public Class Form_Zentrale
                 Dim DINOrdner As String
                 DINOrdner = My.Application.Info.DirectoryPath + "\Daten\DIN\" + e.Item.Key
 
-                PictureVorschau.Image = Image.FromFile(DINOrdner & "\Bild-2.gif")
+                PictureVorschau.Image = Image.FromFile(IO.Path.GetFullPath(DINOrdner & "\Bild-2.gif"))
 
                 PictureVorschau.Visible = True
 
