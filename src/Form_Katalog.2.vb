@@ -18,6 +18,45 @@ Partial Public Class Form_Katalog
     Dim VB_Bauteil_Phi As Single
     Dim VB_Verzeichnis_WB As String
 
+    ''' <summary>
+    ''' Slots 1–8 hold the materials shown in the table. Index 0 is never used.
+    ''' </summary>
+    Dim VB_Bauteil_Name(8) As String                 'Variable für Systemstring
+    Dim VB_Bauteil_Dichte(8) As Single               'Variable für Systemzahl
+    Dim VB_Bauteil_Lambda(8) As Single               'Variable für Systemzahl
+    Dim VB_Bauteil_Dicke(8) As Single                'Variable für Systemzahl
+
+    Dim VB_Bauteil_Name_Variable_1(15) As String     'Variable für Systemstring
+    Dim VB_Bauteil_Dichte_Variable_1(15) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Lambda_Variable_1(15) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Dicke_Variable_1(15) As Single    'Variable für Systemzahl
+    Dim VB_Bauteil_Name_Variable_2(10) As String     'Variable für Systemstring
+    Dim VB_Bauteil_Dichte_Variable_2(10) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Lambda_Variable_2(10) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Dicke_Variable_2(10) As Single    'Variable für Systemzahl
+    Dim VB_Bauteil_Name_Variable_3(10) As String     'Variable für Systemstring
+    Dim VB_Bauteil_Dichte_Variable_3(10) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Lambda_Variable_3(10) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Dicke_Variable_3(10) As Single    'Variable für Systemzahl
+    Dim VB_Bauteil_Name_Variable_4(10) As String     'Variable für Systemstring
+    Dim VB_Bauteil_Dichte_Variable_4(10) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Lambda_Variable_4(10) As Single   'Variable für Systemzahl
+    Dim VB_Bauteil_Dicke_Variable_4(10) As Single    'Variable für Systemzahl
+
+    ''' <summary>
+    ''' Verzeichnis is the detail folder under Daten\DIN. Nr is the slot to edit and Typ 1 edits
+    ''' it; Typ 0 takes the bridge into the first free slot.
+    ''' </summary>
+    Public Sub New(ByVal Verzeichnis As String, ByVal Nr As Single, ByVal Typ As Single)
+
+        InitializeComponent()
+
+        VB_Verzeichnis_WB = Verzeichnis
+        VB_Bauteil_Nr = Nr
+        VB_Bauteil_Typ = Typ
+
+    End Sub
+
     Private Sub ButtonUebernahme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim i As Single
         Dim Typ As Single

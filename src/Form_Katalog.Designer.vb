@@ -1940,4 +1940,162 @@ Partial Class Form_Katalog
 
     End Sub
 
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Datenbanklabel_3 As System.Windows.Forms.Label
+    Friend WithEvents Datenbanklabel_1 As System.Windows.Forms.Label
+    Friend WithEvents Datenbanklabel_2 As System.Windows.Forms.Label
+    Friend WithEvents Datenbanklabel_0 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_Bauteil_4 As System.Windows.Forms.Label
+    Friend WithEvents Label_Bauteil_3 As System.Windows.Forms.Label
+    Friend WithEvents Label_Bauteil_2 As System.Windows.Forms.Label
+    Friend WithEvents Label_Bauteil_1 As System.Windows.Forms.Label
+    Friend WithEvents ButtonUebernahme As System.Windows.Forms.Button
+    Friend WithEvents ButtonAbbrechen As System.Windows.Forms.Button
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Bild_Baustoffe_Label_UWert_1 As System.Windows.Forms.Label
+    Friend WithEvents Kasten_UWert_2 As System.Windows.Forms.Panel
+    Friend WithEvents Bild_Baustoffe_Label_UWert_2 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_8 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_7 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_6 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_5 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_4 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_3 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_2 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Lambda_1 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_8 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_7 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_6 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_5 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_4 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_3 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_2 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Dichte_1 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_8 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_7 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_6 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_5 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_4 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_3 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_2 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Bezeichnung_1 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_8 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_7 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_6 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_5 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_4 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_3 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_2 As System.Windows.Forms.Label
+    Friend WithEvents Bild_Baustoffe_Label_Nr_1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Textfeld_Bemerkung As System.Windows.Forms.RichTextBox
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupPhi0 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents GroupPhi1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Phi_Text3_1 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Wert1 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Phi_Text2_1 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Text1_1 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupPhi2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Text1_2 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Wert2 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label_Art_2 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label_Art_1 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents GroupPhi3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Phi_Wert3 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Wert3Norm As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupPhi4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Phi_Text1_4 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Wert4_2 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Phi_Wert4 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Wert4Norm As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GroupPhi9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Phi_Text1_9 As System.Windows.Forms.Label
+    Friend WithEvents Phi_Wert9 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
 End Class
