@@ -230,6 +230,11 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End If
         End Sub
 
+        ' Gruppen werden nicht ausgewählt, damit ihre Kopfzeile ihre Farbe behält.
+        Private Sub m_Baum_BeforeSelect(ByVal sender As Object, ByVal e As TreeViewCancelEventArgs) Handles m_Baum.BeforeSelect
+            If TypeOf e.Node.Tag Is UltraExplorerBarGroup Then e.Cancel = True
+        End Sub
+
         ' Der Quick-Customize-Knopf listet die Gruppen; die gewählte Gruppe wird aufgeklappt.
         Private Sub m_Knopf_Click(ByVal sender As Object, ByVal e As EventArgs) Handles m_Knopf.Click
             Dim Menue As New ContextMenuStrip()

@@ -30,6 +30,7 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
             container.Add(Me)
             m_Reiter.Dock = DockStyle.Top
             m_Reiter.GripStyle = ToolStripGripStyle.Hidden
+            m_Reiter.ShowItemToolTips = False
             m_Reiter.Visible = False
         End Sub
 
@@ -54,10 +55,21 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
             Next
         End Sub
 
-        ' Neue Fenster bekommen einen Reiter, der Reiter des aktiven Fensters wird markiert.
         Private Sub m_MdiParent_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs) Handles m_MdiParent.MdiChildActivate
+            ReiterAbgleichen()
+        End Sub
+
+        Private Sub Fenster_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+            Dim Reiter As ToolStripItem = ReiterSuchen(sender)
+            If Reiter IsNot Nothing Then m_Reiter.Items.Remove(Reiter)
+            ReiterAbgleichen(sender)
+        End Sub
+
+        ' Neue Fenster bekommen einen Reiter, der Reiter des aktiven Fensters wird markiert. Ein eben
+        ' geschlossenes Fenster steht noch in MdiChildren und bekommt keinen Reiter mehr.
+        Private Sub ReiterAbgleichen(Optional ByVal Geschlossen As Object = Nothing)
             For Each Fenster As Form In m_MdiParent.MdiChildren
-                If ReiterSuchen(Fenster) Is Nothing AndAlso Not Fenster.IsDisposed Then
+                If ReiterSuchen(Fenster) Is Nothing AndAlso Fenster IsNot Geschlossen AndAlso Not Fenster.IsDisposed Then
                     Dim Reiter As New ToolStripButton(Fenster.Text)
                     Reiter.Tag = Fenster
                     m_Reiter.Items.Add(Reiter)
@@ -68,12 +80,6 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
             For Each Reiter As ToolStripButton In m_Reiter.Items
                 Reiter.Checked = Reiter.Tag Is m_MdiParent.ActiveMdiChild
             Next
-            m_Reiter.Visible = m_Reiter.Items.Count > 0
-        End Sub
-
-        Private Sub Fenster_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
-            Dim Reiter As ToolStripItem = ReiterSuchen(sender)
-            If Reiter IsNot Nothing Then m_Reiter.Items.Remove(Reiter)
             m_Reiter.Visible = m_Reiter.Items.Count > 0
         End Sub
 
