@@ -186,8 +186,8 @@ Partial Public Class Form_Katalog
                 PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
                 PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
             Else
-                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
+                PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2.gif"))
+                PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1.gif"))
                 PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3.gif"))
             End If
         End If
@@ -264,7 +264,7 @@ Partial Public Class Form_Katalog
     '-----------------------------------------------------------------------------------------------
     ' Abbruch durch klick
     '-----------------------------------------------------------------------------------------------
-    Private Sub ButtonAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAbbrechen.Click
 
         Me.Close()
 
@@ -274,9 +274,9 @@ Partial Public Class Form_Katalog
     '-----------------------------------------------------------------------------------------------
     ' Auswahl der Box Click
     '-----------------------------------------------------------------------------------------------
-    Private Sub Auswahl_Bauteil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Auswahl_Bauteil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Bauteil_1.SelectedIndexChanged, Auswahl_Bauteil_2.SelectedIndexChanged, Auswahl_Bauteil_3.SelectedIndexChanged, Auswahl_Bauteil_4.SelectedIndexChanged
 
-        Alles_Aktualisieren()
+        If VB_Einlesen = 1 Then Alles_Aktualisieren()
 
     End Sub
 
@@ -383,7 +383,7 @@ Partial Public Class Form_Katalog
                 GroupPhi4.Visible = True
                 Phi_Wert4.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
                 Phi_Wert4_2.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
-                Phi_Wert4Norm.Text = IniFile_Phi.ReadSingle("Allgemein", "Vorgabe_Phi", "0")
+                Phi_Wert4Norm.Text = IniFile_Phi.ReadSingle("Allgemein", "Vorgabe_Phi", "0") / 1000
                 Phi_Text1_4.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
             Case 5
                 ' --- bei Fensterverlust auf der Ebene eines Fensters sowie den Verlust am Sturz:
