@@ -49,7 +49,7 @@ Namespace C1.Win.C1FlexGrid.Classic
             Me.ReadOnly = True
             Me.MultiSelect = False
             Me.BackgroundColor = System.Drawing.SystemColors.Window
-            Me.RowTemplate.Height = 18
+            Me.RowTemplate.Height = 20
         End Sub
 
         ''' <summary>Anzahl der Zeilen einschließlich der festen Kopfzeilen.</summary>

@@ -55,18 +55,18 @@ Namespace C1.C1Preview
     Public Class RenderGraphics
         Inherits RenderObject
 
-        ' 150 Bildpunkte je Zoll: scharf genug für die Vorschau in Fensterbreite.
+        ' Gezeichnet wird in 1/100 Zoll (Bild auf 100 dpi gestellt, so passen auch Schriften in
+        ' Punkt); das Bild selbst hat 150 Bildpunkte je Zoll, scharf genug für die Vorschau.
         Private Const Aufloesung As Single = 150
         Private ReadOnly m_Bild As System.Drawing.Bitmap
         Private ReadOnly m_Graphics As System.Drawing.Graphics
 
         Public Sub New()
             m_Bild = New System.Drawing.Bitmap(CInt(827 * Aufloesung / 100), CInt(1169 * Aufloesung / 100))
-            m_Bild.SetResolution(Aufloesung, Aufloesung)
+            m_Bild.SetResolution(100, 100)
             m_Graphics = System.Drawing.Graphics.FromImage(m_Bild)
             m_Graphics.Clear(System.Drawing.Color.White)
-            m_Graphics.PageUnit = System.Drawing.GraphicsUnit.Inch
-            m_Graphics.PageScale = 0.01F
+            m_Graphics.ScaleTransform(Aufloesung / 100, Aufloesung / 100)
             m_Graphics.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias
             m_Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
         End Sub
