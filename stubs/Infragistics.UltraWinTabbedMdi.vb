@@ -45,16 +45,6 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
             End Set
         End Property
 
-        ' Die Reiterleiste wird vor dem MDI-Bereich angedockt, damit dieser den Rest füllt.
-        Private Sub m_MdiParent_Load(ByVal sender As Object, ByVal e As EventArgs) Handles m_MdiParent.Load
-            For Each Element As Control In m_MdiParent.Controls
-                If TypeOf Element Is MdiClient Then
-                    m_MdiParent.Controls.SetChildIndex(m_Reiter, 0)
-                    m_MdiParent.Controls.SetChildIndex(Element, 0)
-                End If
-            Next
-        End Sub
-
         Private Sub m_MdiParent_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs) Handles m_MdiParent.MdiChildActivate
             ReiterAbgleichen()
         End Sub
