@@ -54,12 +54,12 @@ Public Class IniReader
                 Zeilen.Insert(Ende + 1, Key & "=" & Value)
             End If
         End If
-        IO.File.WriteAllLines(Dateiname, Zeilen.ToArray(), System.Text.Encoding.Default)
+        IO.File.WriteAllLines(Dateiname, Zeilen.ToArray(), System.Text.Encoding.GetEncoding(1252))
     End Sub
 
     Private Function Zeilen_Lesen() As List(Of String)
         If Not IO.File.Exists(Dateiname) Then Return New List(Of String)
-        Return New List(Of String)(IO.File.ReadAllLines(Dateiname, System.Text.Encoding.Default))
+        Return New List(Of String)(IO.File.ReadAllLines(Dateiname, System.Text.Encoding.GetEncoding(1252)))
     End Function
 
     Private Shared Function Ist_Abschnitt(ByVal Zeile As String) As Boolean
