@@ -361,9 +361,10 @@ Public Class Form_Zentrale
                 ' --->>> Test abgelaufen!
                 ' ------------------------------------------------------------------------------------
                 MsgBox("Die Testzeit ist abgelaufen!" & vbCrLf & vbCrLf & "Die Software wird beendet.")
-                ' Set before Close so OnClosing neither asks nor saves.
+                ' Set before Close so OnClosing neither asks nor saves. Close runs after Load:
+                ' Mono disposes a form closed during Load and Show then fails on it.
                 Sofortbeenden = 1
-                Me.Close()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 ' ------------------------------------------------------------------------------------
                 ' ---<<< Test abgelaufen!
             Else
