@@ -109,6 +109,28 @@ Public Module TestHelfer
         Return Texte
     End Function
 
+    ''' <summary>
+    ''' Führt den Auslöser aus und bedient das modale Fenster vom Typ T, sobald es offen ist (wie
+    ''' Meldungen, dazu dieses eine Fenster). Gibt die Texte der Meldungen zurück.
+    ''' </summary>
+    Public Function Im_Dialog(Of T As Form)(ByVal Ausloeser As Action, ByVal Bedienung As Action(Of T)) As List(Of String)
+        Dim Waechter As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Waechter.Tick,
+            Sub()
+                Dim Dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                If Dialog IsNot Nothing Then
+                    Waechter.Stop()
+                    Bedienung(Dialog)
+                End If
+            End Sub
+        Waechter.Start()
+        Try
+            Return Meldungen(Ausloeser)
+        Finally
+            Waechter.Dispose()
+        End Try
+    End Function
+
     Private Function Alle_Steuerelemente(ByVal Eltern As Control) As List(Of Control)
         Dim Liste As New List(Of Control)
         For Each Kind As Control In Eltern.Controls
