@@ -77,4 +77,18 @@ Public Class LizenzTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Zurueckgestellte_Uhr_gibt_eine_Warnung_und_bleibt_Demo()
+        Im_UI_Thread(
+            Sub()
+                Dim Zentrale As Form_Zentrale = Programm_Starten()
+                Beenden(Zentrale)
+                ' Der letzte Start liegt für den Stand-in einen Tag in der Zukunft.
+                Dim Zaehler As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(sevLock).Assembly.Location), "sevLock.dat")
+                IO.File.WriteAllLines(Zaehler, {"1", CStr(Now.AddDays(1).Ticks), "False"})
+                Assert.Equal({"ACHTUNG! Systemdatum wurde zurückgesetzt!"}, Wieder_Starten(Zentrale))
+                Assert.True(Zentrale.PanelDemoversion.Visible)
+            End Sub)
+    End Sub
+
 End Class
