@@ -281,7 +281,7 @@ Partial Public Class Form_Katalog
 
             ' Comma and full stop both count as the decimal separator. An empty or fully selected
             ' box gets "0," instead, and a second separator key is dropped once a comma is
-            ' present. Anywhere else the key goes in as typed.
+            ' present. Anywhere else the key goes in as a comma.
             If Asc(e.KeyChar) = 44 Or Asc(e.KeyChar) = 46 Then
 
                 If InStr(.Text, ",") < 1 Then
@@ -293,6 +293,10 @@ Partial Public Class Form_Katalog
                         .AppendText("0,")
 
                         e.Handled = True
+
+                    Else
+
+                        e.KeyChar = ","c
 
                     End If
 

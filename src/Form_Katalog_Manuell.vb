@@ -76,6 +76,10 @@ Public Class Form_Katalog_Manuell
 
                         e.Handled = True
 
+                    Else
+
+                        e.KeyChar = ","c
+
                     End If
 
                 Else

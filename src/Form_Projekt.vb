@@ -61,6 +61,8 @@ Public Class Form_Projekt
                         If .SelectionLength > 0 Then .Text = ""
                         .AppendText("0,")
                         e.Handled = True
+                    Else
+                        e.KeyChar = ","c
                     End If
                 Else
                     ' A second separator is refused once a comma is present.

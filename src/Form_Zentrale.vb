@@ -766,7 +766,8 @@ Public Class Form_Zentrale
             Dim INI_ProjektDaten As IniReader
             INI_ProjektDaten = New IniReader(OpenFileDialog1.FileName)
 
-
+            ' Slots above the file's count must not keep the previous project's bridges.
+            Variablen_Zuruecksetzen()
             VB_Allgemein.Projektname = INI_ProjektDaten.ReadString("Allgemein", "Bauvorhaben", "")
             ' Flaeche is scaled the same way as lengths. ToolStripMenuItemSpeichern_Click
             ' multiplies it by Landesmultiplikator on save.

@@ -173,7 +173,7 @@ Public Class KatalogTests
                 Dim Fenster As Form_Katalog = Detail_Oeffnen(Zentrale, 0, 0)
                 Fenster.Auswahl_Bauteil_1.SelectedIndex = 1
                 Fenster.TextBox_Bezeichnung.Text = "Sockel Nord"
-                Fenster.TextBox_Laenge.Text = "12,5"
+                Tippen(Fenster.TextBox_Laenge, "12.5")
                 Fenster.ButtonUebernahme.PerformClick()
                 Warten(100)
 

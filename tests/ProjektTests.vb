@@ -83,12 +83,13 @@ Public Class ProjektTests
             Sub()
                 Dim Zentrale As Form_Zentrale = Programm_Starten()
                 Dim Buerozeile As String = VB_Allgemein.Buerozeile
-                For Each Flaeche As String In {"312,5", "viel"}
+                ' Getippt wird ein Punkt zum Komma, und jedes weitere Trennzeichen fällt weg.
+                For Each Flaeche As String In {"312,5", "viel", "312.5."}
                     Zentrale.ToolStripMenuItemProjektdaten.PerformClick()
                     Warten(200)
                     Dim Projekt As Form_Projekt = Waermebrueckenkatalog.My.MyProject.Forms.Form_Projekt
                     Projekt.Text_Projektname.Text = "Neubau Nord"
-                    Projekt.Text_Umfassungsflaeche.Text = Flaeche
+                    If Flaeche.Contains(".") Then Tippen(Projekt.Text_Umfassungsflaeche, Flaeche) Else Projekt.Text_Umfassungsflaeche.Text = Flaeche
                     Projekt.Text_Buerozeile.Text = "Büro Test"
                     Projekt.ButtonOK.PerformClick()
                     Warten(200)
@@ -114,8 +115,9 @@ Public Class ProjektTests
                     Sub() Fenster.ToolStripButtonManuell.PerformClick(),
                     Sub(Dialog)
                         Dialog.TextBox_Bezeichnung.Text = "Attika"
-                        Dialog.TextBox_Laenge.Text = "7,5"
-                        Dialog.TextBox_Psi.Text = "-0,04"
+                        ' Ein Punkt nach Ziffern wird zum Komma.
+                        Tippen(Dialog.TextBox_Laenge, "7.5")
+                        Tippen(Dialog.TextBox_Psi, "-0.04")
                         Dialog.Button_OK.PerformClick()
                     End Sub)
 
@@ -150,12 +152,13 @@ Public Class ProjektTests
                 Assert.Equal(Laenge_in_Datei, New IniReader(Datei).ReadString("WB-1", "Laenge", ""))
                 Assert.Equal(Laenge2_in_Datei, New IniReader(Datei).ReadString("WB-3", "Laenge", ""))
 
-                Zentrale.NeuToolStripMenuItem.PerformClick()
+                ' Das geladene Projekt hat mehr Wärmebrücken als die Datei; sie gehen mit ihm.
+                VB_Bauteil_WB(5).ID = "WDVS_Fenster"
                 Meldungen(Sub() Zentrale.ToolStripMenuItemÖffnen.PerformClick(), MsgBoxResult.Ok, Datei)
 
                 Assert.Equal("Haus", VB_Allgemein.Projektname)
                 Assert.Equal(312.5F, VB_Allgemein.Flaeche)
-                Assert.Equal({"Sockel", "WDVS_Sockel", "", "Manuell"}, {VB_Bauteil_WB(1).Bezeichnung, VB_Bauteil_WB(1).ID, VB_Bauteil_WB(2).ID, VB_Bauteil_WB(3).ID})
+                Assert.Equal({"Sockel", "WDVS_Sockel", "", "Manuell", ""}, {VB_Bauteil_WB(1).Bezeichnung, VB_Bauteil_WB(1).ID, VB_Bauteil_WB(2).ID, VB_Bauteil_WB(3).ID, VB_Bauteil_WB(5).ID})
                 Assert.Equal(2.5F, CSng(VB_Bauteil_WB(1).Laenge))
                 Assert.Equal(0.055F, CSng(VB_Bauteil_WB(1).Phi), 5)
                 Assert.Equal(25.0F, CSng(VB_Bauteil_WB(3).Laenge))

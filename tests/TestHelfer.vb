@@ -70,9 +70,10 @@ Public Module TestHelfer
     ''' <summary>
     ''' Führt die Aktion aus und beantwortet jede Meldung (MsgBox), die währenddessen erscheint, mit
     ''' der Antwort. Ein Dateidialog bekommt den Dateinamen und wird bestätigt, ohne Dateiname
-    ''' abgebrochen. Startbilder werden sofort geschlossen. Gibt die Texte der Meldungen zurück.
+    ''' abgebrochen. Eine InputBox bekommt die Eingabe und wird bestätigt. Startbilder werden
+    ''' sofort geschlossen. Gibt die Texte der Meldungen zurück.
     ''' </summary>
-    Public Function Meldungen(ByVal Aktion As Action, Optional ByVal Antwort As MsgBoxResult = MsgBoxResult.Ok, Optional ByVal Dateiname As String = Nothing) As List(Of String)
+    Public Function Meldungen(ByVal Aktion As Action, Optional ByVal Antwort As MsgBoxResult = MsgBoxResult.Ok, Optional ByVal Dateiname As String = Nothing, Optional ByVal Eingabe As String = Nothing) As List(Of String)
         Dim Texte As New List(Of String)
         Dim Waechter As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler Waechter.Tick,
@@ -90,6 +91,12 @@ Public Module TestHelfer
                             Else
                                 Felder.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Dateiname
                                 Felder.OfType(Of Button).First(Function(b) b.Text.Contains("Open") OrElse b.Text.Contains("Save")).PerformClick()
+                            End If
+                        Case "Form"
+                            ' Die InputBox der Laufzeit ist ein schlichtes Form mit Textfeld und OK.
+                            If Eingabe IsNot Nothing Then
+                                Fenster.Controls.OfType(Of TextBox).First().Text = Eingabe
+                                Fenster.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                             End If
                         Case Else
                             If TypeOf Fenster Is Waermebrueckenkatalog.Form_SplashScreen Then
@@ -130,6 +137,20 @@ Public Module TestHelfer
             Waechter.Dispose()
         End Try
     End Function
+
+    ''' <summary>
+    ''' Tippt den Text Zeichen für Zeichen in das leere oder ganz markierte Feld: KeyPress sieht jede
+    ''' Taste, und was es nicht abfängt, setzt das Feld an der Schreibmarke ein.
+    ''' </summary>
+    Public Sub Tippen(ByVal Feld As TextBox, ByVal Text As String)
+        Dim Taste As MethodInfo = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Feld.SelectAll()
+        For Each Zeichen As Char In Text
+            Dim Ereignis As New KeyPressEventArgs(Zeichen)
+            Taste.Invoke(Feld, New Object() {Ereignis})
+            If Not Ereignis.Handled Then Feld.SelectedText = Ereignis.KeyChar
+        Next
+    End Sub
 
     Private Function Alle_Steuerelemente(ByVal Eltern As Control) As List(Of Control)
         Dim Liste As New List(Of Control)
