@@ -596,7 +596,7 @@ Public Class Form_Ausdruck
                     VB_Variable_WB_Bauteil_4 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-4", "").ToString
 
                     ' Used only to turn the RTF file into plain text. It is never shown. LoadFile
-                    ' throws if the file is missing, which drops the sheet.
+                    ' throws if the file is missing, which drops the sheet with a message.
                     Dim RichTextBox1 As New System.Windows.Forms.RichTextBox
                     RichTextBox1.LoadFile(My.Application.Info.DirectoryPath & "\Daten\DIN\" & WB_Verzeichnis & "\BauteilDaten.rtf")
 
@@ -652,6 +652,7 @@ Public Class Form_Ausdruck
                     VB_Bauteil_Beschreibung = "Bei den Grafiken handelt es sind um Systemgrafiken und " & "nicht um Ausführungszeichnungen. Als Grundlage wurde die " & "DIN 4108 Bbl 2:2006-03 berücksichtigt."
 
                     Dim VB_Baustoffe_Name As String = RichTextBox1.Text
+                    RichTextBox1.Dispose()
 
 
                     VB_Name_var = "1"
@@ -722,16 +723,22 @@ Public Class Form_Ausdruck
 
 
                     'Zeichnungsbilder einfügen
-                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-2.gif")), 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
+                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-2.gif"))
+                        g.Graphics.DrawImage(Bild, 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
+                    End Using
                     ' Layout grid: a large drawing at 80–200 × 50–162 mm, then three 60 × 56 mm
                     ' panels at 162–218 mm. From left to right these hold Bild-1, the material
                     ' text and Bild-3.
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
 
-                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-1.gif")), 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
+                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-1.gif"))
+                        g.Graphics.DrawImage(Bild, 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
+                    End Using
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
 
-                    g.Graphics.DrawImage(System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-3.gif")), 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
+                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-3.gif"))
+                        g.Graphics.DrawImage(Bild, 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
+                    End Using
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
 
                     'Baustoffvorlage links oben einfügen
@@ -912,14 +919,15 @@ Public Class Form_Ausdruck
 
                     ' The page is added only after every drawing step has succeeded. Any exception
                     ' earlier, such as a missing GIF or RTF file, leaves this bridge without a
-                    ' data sheet and shows no message, because the Catch below is empty.
+                    ' data sheet, and the Catch below names the error.
                     doc.Body.Children.Add(g)
                     ' The outline entry carries the catalogue number, matching the sheet title.
                     doc.Outlines.Add("Wärmebrücke Nr." & WB_Nummer, g)
 
             End Select
 
-        Catch
+        Catch ex As Exception
+            MsgBox("Es ist ein Fehler beim Erstellen der Seite " & Seitennummer & " des Ausdrucks aufgetreten!" & vbCrLf & vbCrLf & "Fehlernummer: " & Err.Number & vbCrLf & Err.Description, MsgBoxStyle.Critical, "Fehler")
         End Try
 
     End Sub

@@ -123,6 +123,7 @@ Public Class Form_Zusammenstellung
                         VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge = InputBox("Bitte geben Sie die Länge ein. [m]", _
                                                                                                   "Manuelle Eingabe", _
                                                                                                   VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge)
+                        If Not IsNumeric(VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge) Then VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge = 0
                     End If
 
                     VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi = InputBox("Bitte geben Sie den Wärmebrückenfaktor Psi ein. [W/(mK)]", _
@@ -133,6 +134,7 @@ Public Class Form_Zusammenstellung
                         VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi = InputBox("Bitte geben Sie den Wärmebrückenfaktor Psi ein. [W/(mK)]", _
                                                                                                     "Manuelle Eingabe", _
                                                                                                     VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi)
+                        If Not IsNumeric(VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi) Then VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi = 0
                     End If
                     Call Alles_Aktualisieren()
                     Return
@@ -209,6 +211,7 @@ Public Class Form_Zusammenstellung
                         VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge = InputBox("Bitte geben Sie die Länge ein. [m]", _
                                                                                                   "Manuelle Eingabe", _
                                                                                                   VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge)
+                        If Not IsNumeric(VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge) Then VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Laenge = 0
                     End If
 
                     VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi = InputBox("Bitte geben Sie den Wärmebrückenfaktor Psi ein. [W/(mK)]", _
@@ -219,6 +222,7 @@ Public Class Form_Zusammenstellung
                         VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi = InputBox("Bitte geben Sie den Wärmebrückenfaktor Psi ein. [W/(mK)]", _
                                                                                                     "Manuelle Eingabe", _
                                                                                                     VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi)
+                        If Not IsNumeric(VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi) Then VB_Bauteil_WB(C1FlexGrid.TextMatrix(C1FlexGrid.Row, 0)).Phi = 0
                     End If
                     ' After the old-style input, the entry is stored as "Manuell" with the
                     ' selections reset, so later edits use Form_Katalog_Manuell.
@@ -280,8 +284,9 @@ Public Class Form_Zusammenstellung
                 If VB_Bauteil_WB(reihe).ID = "" Then
                     Dim WB_Katalog_Formular As New Form_Katalog_Manuell(reihe)
                     WB_Katalog_Formular.ShowDialog()
-                    ' The slot is marked after the dialog closes. This way the next edit opens
-                    ' Form_Katalog_Manuell, and the slot is no longer found as free.
+                    ' A dialog closed without OK leaves the slot free. After OK the slot is
+                    ' marked, so the next edit opens Form_Katalog_Manuell.
+                    If VB_Bauteil_WB(reihe).ID = "" Then Return
                     VB_Bauteil_WB(reihe).ID = "Manuell"
                     VB_Bauteil_WB(reihe).Auswahl1 = 0
                     VB_Bauteil_WB(reihe).Auswahl2 = 0

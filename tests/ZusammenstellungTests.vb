@@ -88,28 +88,62 @@ Public Class ZusammenstellungTests
     End Sub
 
     <Fact>
-    Public Sub Druckvorschau_hat_Uebersicht_und_ein_Datenblatt_je_Katalogbruecke()
+    Public Sub Zweimal_falsche_Laenge_in_der_alten_Eingabe_gibt_0()
         Im_UI_Thread(
             Sub()
                 Dim Zentrale As Form_Zentrale = Programm_Starten()
-                Platz_Belegen(1, "Sockel", "10", "0,05", "WDVS_Sockel")
-                Platz_Belegen(2, "Eigene Ecke", "4", "0,1", "Manuell")
-                Platz_Belegen(3, "Fenster", "12,5", "0,04", "WDVS_Fenster")
-                VB_Allgemein.Flaeche = 300
+                Platz_Belegen(1, "Altbau", "3", "0,2", "Manuell-Alt")
+                VB_Allgemein.Flaeche = 100
                 Dim Fenster As Form_Zusammenstellung = Zusammenstellung_Oeffnen(Zentrale)
 
-                Fenster.ToolStripPDF.PerformClick()
-                Dim Ausdruck As Form_Ausdruck = Waermebrueckenkatalog.My.MyProject.Forms.Form_Ausdruck
-                Dim Gliederung As TreeView = Ausdruck.C1PrintPreviewControl1.PreviewOutlineView
-                Dim Ende As Date = Now.AddSeconds(20)
-                Do While Gliederung.Nodes.Count = 0 AndAlso Now < Ende
-                    Warten(100)
-                Loop
+                Fenster.C1FlexGrid.Row = 2
+                Dim Texte As List(Of String) = Meldungen(Sub() Fenster.ToolStripButtonBearbeiten.PerformClick(), Eingabe:="viel")
 
-                ' "Manuell" bekommt kein Datenblatt; die Blätter tragen die Nummer des Platzes.
-                Assert.Equal({"Zusammenstellung", "Wärmebrücke Nr.1", "Wärmebrücke Nr.3"}, Gliederung.Nodes.Cast(Of TreeNode).Select(Function(Knoten) Knoten.Text).ToArray())
-                Assert.Equal(3, Ausdruck.C1PrintDocument1.Body.Children.Count)
+                Assert.Equal(2, Texte.Count)
+                Assert.Equal({"viel", "0,00", "0,000"}, Enumerable.Range(1, 3).Select(Function(Spalte) Fenster.C1FlexGrid.TextMatrix(2, Spalte)).ToArray())
+                Assert.StartsWith("Wärmebrückenzusammenstellung - Wärmebrückenzuschlag: 0,0000 W/(m²K)", Fenster.LabelWB.Text)
+                Assert.Equal(Cursors.Default, Fenster.Cursor)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Druckvorschau_hat_Uebersicht_und_ein_Datenblatt_je_Katalogbruecke()
+        ' Einem Detail fehlt ein Bild: sein Datenblatt bleibt aus, und eine Meldung sagt es.
+        Dim Ohne_Bild As String = IO.Path.Combine(Programmordner, "Daten", "DIN", "Ohne_Bild")
+        IO.Directory.CreateDirectory(Ohne_Bild)
+        For Each Datei As String In IO.Directory.GetFiles(IO.Path.Combine(Programmordner, "Daten", "DIN", "WDVS_Sockel"))
+            If IO.Path.GetFileName(Datei) <> "Bild-3.gif" Then IO.File.Copy(Datei, IO.Path.Combine(Ohne_Bild, IO.Path.GetFileName(Datei)), True)
+        Next
+        Try
+            Im_UI_Thread(
+                Sub()
+                    Dim Zentrale As Form_Zentrale = Programm_Starten()
+                    Platz_Belegen(1, "Sockel", "10", "0,05", "WDVS_Sockel")
+                    Platz_Belegen(2, "Eigene Ecke", "4", "0,1", "Manuell")
+                    Platz_Belegen(3, "Fenster", "12,5", "0,04", "WDVS_Fenster")
+                    Platz_Belegen(4, "Ecke", "2", "0,1", "Ohne_Bild")
+                    VB_Allgemein.Flaeche = 300
+                    Dim Fenster As Form_Zusammenstellung = Zusammenstellung_Oeffnen(Zentrale)
+
+                    Dim Ausdruck As Form_Ausdruck = Waermebrueckenkatalog.My.MyProject.Forms.Form_Ausdruck
+                    Dim Gliederung As TreeView = Ausdruck.C1PrintPreviewControl1.PreviewOutlineView
+                    Dim Texte As List(Of String) = Meldungen(
+                        Sub()
+                            Fenster.ToolStripPDF.PerformClick()
+                            Dim Ende As Date = Now.AddSeconds(20)
+                            Do While Gliederung.Nodes.Count = 0 AndAlso Now < Ende
+                                Warten(100)
+                            Loop
+                        End Sub)
+
+                    ' "Manuell" bekommt kein Datenblatt; die Blätter tragen die Nummer des Platzes.
+                    Assert.Equal({"Zusammenstellung", "Wärmebrücke Nr.1", "Wärmebrücke Nr.3"}, Gliederung.Nodes.Cast(Of TreeNode).Select(Function(Knoten) Knoten.Text).ToArray())
+                    Assert.Equal(3, Ausdruck.C1PrintDocument1.Body.Children.Count)
+                    Assert.Contains("Bild-3.gif", Texte.Single())
+                End Sub)
+        Finally
+            IO.Directory.Delete(Ohne_Bild, True)
+        End Try
     End Sub
 
 End Class
