@@ -4,8 +4,8 @@ Imports Microsoft.VisualBasic.Compatibility
 Public Class Form_Suchen
 
     ''' <summary>
-    ''' Slots 1 to 50 are used and slot 0 stays empty; a Frameanzahl or Artanzahl above 50 throws
-    ''' while the boxes are built, and the Catch leaves the remaining boxes uncreated.
+    ''' Slots 1 to 50 are used and slot 0 stays empty; of a Frameanzahl or Artanzahl above 50 only
+    ''' the first 50 get a box.
     ''' </summary>
     Dim CheckBoxTyp(50) As CheckBox
     Dim CheckBoxBereich(50) As CheckBox
@@ -46,6 +46,7 @@ Public Class Form_Suchen
 
         'Aktuelle Anzahl der zur verfuegung stehennden Eintraege einlesen
         Stelle_C_Max = IniFile.ReadLong("Allgemein", "Frameanzahl", 1)
+        If Stelle_C_Max > UBound(CheckBoxBereich) Then Stelle_C_Max = UBound(CheckBoxBereich)
 
         'Die Checkboxen koennen nicht statisch angelegt werden und müssen daher Dynamisch durch
         'ein Array angemeldet werden deshalb müssen den Werten die im Ini stehen mit Zahlen
@@ -62,6 +63,7 @@ Public Class Form_Suchen
 
         'Aktuelle Anzahl der zur verfuegung stehennden Eintraege einlesen
         Stelle_C_Max = IniFile.ReadLong("Allgemein", "Artanzahl", 1)
+        If Stelle_C_Max > UBound(CheckBoxTyp) Then Stelle_C_Max = UBound(CheckBoxTyp)
 
         'Checkboxen auswerten
         For Stelle_C = 1 To Stelle_C_Max
@@ -84,6 +86,7 @@ Public Class Form_Suchen
 
             'Aktuelle Anzahl der zur verfuegung stehennden Eintraege einlesen
             Stelle_C_Max = IniFile.ReadLong("Allgemein", "Frameanzahl", 1)
+            If Stelle_C_Max > UBound(CheckBoxBereich) Then Stelle_C_Max = UBound(CheckBoxBereich)
 
             For Stelle_I As Integer = 1 To Stelle_C_Max
 
@@ -146,6 +149,7 @@ Public Class Form_Suchen
 
             'Aktuelle Anzahl der zur verfuegung stehennden Eintraege einlesen
             Stelle_C_Max = IniFile.ReadLong("Allgemein", "Artanzahl", 1)
+            If Stelle_C_Max > UBound(CheckBoxTyp) Then Stelle_C_Max = UBound(CheckBoxTyp)
 
             'Systemmenge durchlaufen
             For Stelle_I As Integer = 1 To Stelle_C_Max
@@ -310,8 +314,15 @@ Public Class Form_Suchen
 
         Catch
             ' This is reached when no row matches, because SetSelected(0) throws on an empty list;
-            ' the count in the caption is then not updated.
+            ' the caption then shows the count 0 and the preview is emptied.
             ButtonOeffnen.Enabled = False
+            GroupBoxAuswahl.Text = "Auswahl (" & Z & ")"
+            PictureBox.Image = Nothing
+            GroupBoxVorschau.Text = "Vorschau"
+            Datenbanklabel_0.Text = ""
+            Datenbanklabel_1.Text = ""
+            Datenbanklabel_2.Text = ""
+            Datenbanklabel_3.Text = ""
 
         End Try
     End Sub

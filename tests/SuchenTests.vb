@@ -105,4 +105,25 @@ Public Class SuchenTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Mehr_als_50_Bereiche_und_Typen_zeigen_die_ersten_50_und_lassen_sich_schliessen()
+        Dim Datei As String = IO.Path.Combine(Programmordner, "NavDaten.dat")
+        Dim Inhalt As Byte() = IO.File.ReadAllBytes(Datei)
+        Try
+            Dim Ini As New IniReader(Datei)
+            Ini.Write("Allgemein", "Frameanzahl", "51")
+            Ini.Write("Allgemein", "Artanzahl", "51")
+            Im_UI_Thread(
+                Sub()
+                    Dim Suchen As Form_Suchen = Suchen_Oeffnen(Programm_Starten())
+                    Assert.Equal(50, Suchen.GroupBoxBereich.Controls.OfType(Of CheckBox).Count())
+                    Assert.Equal({Sockel, Fenster, Traufe}, Zeilen(Suchen))
+                    Suchen.ButtonAbbrechen.PerformClick()
+                    Assert.True(Suchen.IsDisposed)
+                End Sub)
+        Finally
+            IO.File.WriteAllBytes(Datei, Inhalt)
+        End Try
+    End Sub
+
 End Class
