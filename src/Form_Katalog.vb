@@ -113,6 +113,8 @@ Partial Public Class Form_Katalog
         Dim VarDateiname As String
         Dim VarVerzeichnis As String
         Dim Variable_IniDatei As New IniReader(My.Application.Info.DirectoryPath & "\Daten\DIN\" & VB_Verzeichnis_WB & "\BauteilDaten.dat")
+        ' The pictures shown so far; each one that a new picture replaces is released at the end.
+        Dim Alte_Bilder() As System.Drawing.Image = {PictureBox1.Image, PictureBox2.Image, PictureBox3.Image}
 
 
         ' Bildverzeichnis festlegen:
@@ -192,6 +194,9 @@ Partial Public Class Form_Katalog
             End If
         End If
 
+        For Each Bild As System.Drawing.Image In Alte_Bilder
+            If Bild IsNot Nothing AndAlso Bild IsNot PictureBox1.Image AndAlso Bild IsNot PictureBox2.Image AndAlso Bild IsNot PictureBox3.Image Then Bild.Dispose()
+        Next
 
     End Sub
 
