@@ -106,10 +106,10 @@ Partial Public Class Form_Katalog
         End If
 
         'Bauteilname auslesen
-        Datenbanklabel_0.Text = IniFile.ReadString("Allgemein", "Bauteilname-1", "").ToString
-        Datenbanklabel_1.Text = IniFile.ReadString("Allgemein", "Bauteilname-2", "").ToString
-        Datenbanklabel_2.Text = IniFile.ReadString("Allgemein", "Bauteilname-3", "").ToString
-        Datenbanklabel_3.Text = IniFile.ReadString("Allgemein", "Bauteilname-4", "").ToString
+        Datenbanklabel_0.Text = IniFile.ReadString("Allgemein", "Bauteilname-1", "")
+        Datenbanklabel_1.Text = IniFile.ReadString("Allgemein", "Bauteilname-2", "")
+        Datenbanklabel_2.Text = IniFile.ReadString("Allgemein", "Bauteilname-3", "")
+        Datenbanklabel_3.Text = IniFile.ReadString("Allgemein", "Bauteilname-4", "")
 
         'Beschreibung laden
         Textfeld_Bemerkung.LoadFile(My.Application.Info.DirectoryPath & "\Daten\DIN\" & VB_Verzeichnis_WB & "\BauteilDaten.rtf")
@@ -147,7 +147,7 @@ Partial Public Class Form_Katalog
 
         'Variablen Baustoff auslesen
         For i = 1 To 8
-            VB_Bauteil_Name(i) = IniFile.ReadString("Bauteil", "Name-" & i, "").ToString
+            VB_Bauteil_Name(i) = IniFile.ReadString("Bauteil", "Name-" & i, "")
             ' Numeric values are stored times 1000 in the file, e.g. 2100 → 2.1.
             VB_Bauteil_Dichte(i) = IniFile.ReadSingle("Bauteil", "Dichte-" & i, "0") / 1000
             VB_Bauteil_Lambda(i) = IniFile.ReadSingle("Bauteil", "Lambda-" & i, "0") / 1000
@@ -156,7 +156,7 @@ Partial Public Class Form_Katalog
 
         'Variable ausw. Baustoffe aus BauteilDaten.dat für Variable 1 auslesen
         For i = 1 To 15
-            VB_Bauteil_Name_Variable_1(i) = IniFile.ReadString("Variable-1", "Name-Variable-" & i, "").ToString
+            VB_Bauteil_Name_Variable_1(i) = IniFile.ReadString("Variable-1", "Name-Variable-" & i, "")
             VB_Bauteil_Dichte_Variable_1(i) = IniFile.ReadSingle("Variable-1", "Dichte-Variable-" & i, "0") / 1000
             VB_Bauteil_Lambda_Variable_1(i) = IniFile.ReadSingle("Variable-1", "Lambda-Variable-" & i, "0") / 1000
             VB_Bauteil_Dicke_Variable_1(i) = IniFile.ReadSingle("Variable-1", "Dicke-Variable-" & i, "0") / 1000
@@ -164,9 +164,9 @@ Partial Public Class Form_Katalog
 
         'Variable ausw. Baustoffe aus BauteilDaten.dat für Variable 2 bis 4 auslesen
         For i = 1 To 10
-            VB_Bauteil_Name_Variable_2(i) = IniFile.ReadString("Variable-2", "Name-Variable-" & i, "").ToString
-            VB_Bauteil_Name_Variable_3(i) = IniFile.ReadString("Variable-3", "Name-Variable-" & i, "").ToString
-            VB_Bauteil_Name_Variable_4(i) = IniFile.ReadString("Variable-4", "Name-Variable-" & i, "").ToString
+            VB_Bauteil_Name_Variable_2(i) = IniFile.ReadString("Variable-2", "Name-Variable-" & i, "")
+            VB_Bauteil_Name_Variable_3(i) = IniFile.ReadString("Variable-3", "Name-Variable-" & i, "")
+            VB_Bauteil_Name_Variable_4(i) = IniFile.ReadString("Variable-4", "Name-Variable-" & i, "")
 
             VB_Bauteil_Dichte_Variable_2(i) = IniFile.ReadSingle("Variable-2", "Dichte-Variable-" & i, "0") / 1000
             VB_Bauteil_Dichte_Variable_3(i) = IniFile.ReadSingle("Variable-3", "Dichte-Variable-" & i, "0") / 1000
@@ -200,7 +200,6 @@ Partial Public Class Form_Katalog
 
     Private Sub ButtonUebernahme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUebernahme.Click
         Dim i As Single
-        Dim Typ As Single
 
         Select Case VB_Allgemein.Hersteller
             Case 9
@@ -218,9 +217,7 @@ Partial Public Class Form_Katalog
 
         End Select
 
-        Typ = VB_Bauteil_Typ
-
-        Select Case Typ
+        Select Case VB_Bauteil_Typ
                     Case 0:
                         ' A slot is free while its ID is empty, and slot 0 is never used. If all
                         ' 100 are taken, VB_Bauteil_Nr keeps its old value and that slot is
