@@ -7,9 +7,8 @@ Partial Public Class Form_Katalog
     '-----------------------------------------------------------------------------------------------
     Private Sub Baustoffe_Fuellen()
 
-        Dim strDateiname As String
-        Dim strIniVariable As String
-        Dim intBaustoffAuswahlNummer As Integer
+        Dim strBaustofftabellenNr As String
+        Dim strAnzahlVariablen As String
         Dim sngBaustoffAuswahlNummer As Single
         ' Every procedure here opens BauteilDaten.dat from the folder VB_Verzeichnis_WB, so all
         ' values and pictures shown belong to that one detail folder.
@@ -17,61 +16,57 @@ Partial Public Class Form_Katalog
 
 
         ' Anzahl der Variablen in der ini-Datei einlesen:
-        strIniVariable = IniFile_Wert.ReadLong("Allgemein", "AnzahlVariablen", 1)
+        strAnzahlVariablen = IniFile_Wert.ReadLong("Allgemein", "AnzahlVariablen", 1)
 
 
         ' Variable Baustoff 1 eintragen, sofern es vorhanden ist:
-        If strIniVariable >= 1 Then
+        If strAnzahlVariablen >= 1 Then
             ' BaustofftabellenNr names the slot of the VB_Bauteil arrays that this variable
-            ' material overwrites. strDateiname holds that number, and CSng turns it back into the
-            ' index. Two variables pointing at the same slot leave the later one in place.
-            strDateiname = IniFile_Wert.ReadLong("Variable-1", "BaustofftabellenNr", 1)
+            ' material overwrites. strBaustofftabellenNr holds that number, and CSng turns it back
+            ' into the index. Two variables pointing at the same slot leave the later one in place.
+            strBaustofftabellenNr = IniFile_Wert.ReadLong("Variable-1", "BaustofftabellenNr", 1)
             ' The lists count from 0 while the Variable arrays are read from index 1. With no
             ' selection, SelectedIndex is -1 and the index becomes 0.
-            intBaustoffAuswahlNummer = Auswahl_Bauteil_1.SelectedIndex + 1
-            sngBaustoffAuswahlNummer = intBaustoffAuswahlNummer.ToString
+            sngBaustoffAuswahlNummer = Auswahl_Bauteil_1.SelectedIndex + 1
             ' U_Wert_Fuellen reads VB_Bauteil_Dicke and VB_Bauteil_Lambda from these slots, so
             ' they must be filled before the U-values are computed.
-            VB_Bauteil_Name(CSng(strDateiname)) = VB_Bauteil_Name_Variable_1(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dichte(CSng(strDateiname)) = VB_Bauteil_Dichte_Variable_1(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Lambda(CSng(strDateiname)) = VB_Bauteil_Lambda_Variable_1(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dicke(CSng(strDateiname)) = VB_Bauteil_Dicke_Variable_1(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Name(CSng(strBaustofftabellenNr)) = VB_Bauteil_Name_Variable_1(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dichte(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dichte_Variable_1(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Lambda(CSng(strBaustofftabellenNr)) = VB_Bauteil_Lambda_Variable_1(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dicke(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dicke_Variable_1(sngBaustoffAuswahlNummer)
         End If
 
 
         ' Variable Baustoff 2 eintragen, sofern es vorhanden ist:
-        If strIniVariable >= 2 Then
-            strDateiname = IniFile_Wert.ReadLong("Variable-2", "BaustofftabellenNr", 1)
-            intBaustoffAuswahlNummer = Auswahl_Bauteil_2.SelectedIndex + 1
-            sngBaustoffAuswahlNummer = intBaustoffAuswahlNummer.ToString
-            VB_Bauteil_Name(CSng(strDateiname)) = VB_Bauteil_Name_Variable_2(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dichte(CSng(strDateiname)) = VB_Bauteil_Dichte_Variable_2(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Lambda(CSng(strDateiname)) = VB_Bauteil_Lambda_Variable_2(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dicke(CSng(strDateiname)) = VB_Bauteil_Dicke_Variable_2(sngBaustoffAuswahlNummer)
+        If strAnzahlVariablen >= 2 Then
+            strBaustofftabellenNr = IniFile_Wert.ReadLong("Variable-2", "BaustofftabellenNr", 1)
+            sngBaustoffAuswahlNummer = Auswahl_Bauteil_2.SelectedIndex + 1
+            VB_Bauteil_Name(CSng(strBaustofftabellenNr)) = VB_Bauteil_Name_Variable_2(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dichte(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dichte_Variable_2(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Lambda(CSng(strBaustofftabellenNr)) = VB_Bauteil_Lambda_Variable_2(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dicke(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dicke_Variable_2(sngBaustoffAuswahlNummer)
         End If
 
 
         ' Variable Baustoff 3 eintragen, sofern es vorhanden ist:
-        If strIniVariable >= 3 Then
-            strDateiname = IniFile_Wert.ReadLong("Variable-3", "BaustofftabellenNr", 1)
-            intBaustoffAuswahlNummer = Auswahl_Bauteil_3.SelectedIndex + 1
-            sngBaustoffAuswahlNummer = intBaustoffAuswahlNummer.ToString
-            VB_Bauteil_Name(CSng(strDateiname)) = VB_Bauteil_Name_Variable_3(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dichte(CSng(strDateiname)) = VB_Bauteil_Dichte_Variable_3(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Lambda(CSng(strDateiname)) = VB_Bauteil_Lambda_Variable_3(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dicke(CSng(strDateiname)) = VB_Bauteil_Dicke_Variable_3(sngBaustoffAuswahlNummer)
+        If strAnzahlVariablen >= 3 Then
+            strBaustofftabellenNr = IniFile_Wert.ReadLong("Variable-3", "BaustofftabellenNr", 1)
+            sngBaustoffAuswahlNummer = Auswahl_Bauteil_3.SelectedIndex + 1
+            VB_Bauteil_Name(CSng(strBaustofftabellenNr)) = VB_Bauteil_Name_Variable_3(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dichte(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dichte_Variable_3(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Lambda(CSng(strBaustofftabellenNr)) = VB_Bauteil_Lambda_Variable_3(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dicke(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dicke_Variable_3(sngBaustoffAuswahlNummer)
         End If
 
 
         ' Variable Baustoff 4 eintragen, sofern es vorhanden ist:
-        If strIniVariable >= 4 Then
-            strDateiname = IniFile_Wert.ReadLong("Variable-4", "BaustofftabellenNr", 1)
-            intBaustoffAuswahlNummer = Auswahl_Bauteil_4.SelectedIndex + 1
-            sngBaustoffAuswahlNummer = intBaustoffAuswahlNummer.ToString
-            VB_Bauteil_Name(CSng(strDateiname)) = VB_Bauteil_Name_Variable_4(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dichte(CSng(strDateiname)) = VB_Bauteil_Dichte_Variable_4(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Lambda(CSng(strDateiname)) = VB_Bauteil_Lambda_Variable_4(sngBaustoffAuswahlNummer)
-            VB_Bauteil_Dicke(CSng(strDateiname)) = VB_Bauteil_Dicke_Variable_4(sngBaustoffAuswahlNummer)
+        If strAnzahlVariablen >= 4 Then
+            strBaustofftabellenNr = IniFile_Wert.ReadLong("Variable-4", "BaustofftabellenNr", 1)
+            sngBaustoffAuswahlNummer = Auswahl_Bauteil_4.SelectedIndex + 1
+            VB_Bauteil_Name(CSng(strBaustofftabellenNr)) = VB_Bauteil_Name_Variable_4(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dichte(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dichte_Variable_4(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Lambda(CSng(strBaustofftabellenNr)) = VB_Bauteil_Lambda_Variable_4(sngBaustoffAuswahlNummer)
+            VB_Bauteil_Dicke(CSng(strBaustofftabellenNr)) = VB_Bauteil_Dicke_Variable_4(sngBaustoffAuswahlNummer)
         End If
 
 
@@ -110,7 +105,7 @@ Partial Public Class Form_Katalog
     '-----------------------------------------------------------------------------------------------
     Private Sub Bilder_Laden()
 
-        Dim VarDateiname As String
+        Dim VarAustauschBauteil As String
         Dim VarVerzeichnis As String
         Dim Variable_IniDatei As New IniReader(My.Application.Info.DirectoryPath & "\Daten\DIN\" & VB_Verzeichnis_WB & "\BauteilDaten.dat")
         ' The pictures shown so far; each one that a new picture replaces is released at the end.
@@ -123,11 +118,11 @@ Partial Public Class Form_Katalog
 
         ' Variable aus der Ini-Datei einlesen, die definiert wo ausgetauscht wird und wenn sich die   
         ' Bilder tauschen, in welchem Bild es falsch ist:
-        VarDateiname = Variable_IniDatei.ReadString("Austauschbild", "Bauteil", "").ToString
+        VarAustauschBauteil = Variable_IniDatei.ReadString("Austauschbild", "Bauteil", "")
 
 
         ' Bilder laden:
-        If VarDateiname = "" Then
+        If VarAustauschBauteil = "" Then
             ' An empty Bauteil entry means the detail has no alternative pictures. PictureBox1
             ' shows Bild-2 and PictureBox2 shows Bild-1, so file numbers and box numbers are
             ' crossed.
@@ -141,8 +136,8 @@ Partial Public Class Form_Katalog
         ' to "1" for the selected variant n loads the "-2" picture set, and anything else loads
         ' the standard set. A Bauteil value other than empty or 1 to 4 loads nothing, and the
         ' boxes keep their previous images.
-        If VarDateiname = "1" Then
-            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_1.SelectedIndex + 1).ToString, "0").ToString = "1" Then
+        If VarAustauschBauteil = "1" Then
+            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_1.SelectedIndex + 1), "0") = "1" Then
                 ' Bitmap.FromFile keeps each gif open while its image exists, so the files stay
                 ' locked while shown.
                 PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
@@ -156,8 +151,8 @@ Partial Public Class Form_Katalog
         End If
 
 
-        If VarDateiname = "2" Then
-            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_2.SelectedIndex + 1).ToString, "0").ToString = "1" Then
+        If VarAustauschBauteil = "2" Then
+            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_2.SelectedIndex + 1), "0") = "1" Then
                 PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
                 PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
                 PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
@@ -169,8 +164,8 @@ Partial Public Class Form_Katalog
         End If
 
 
-        If VarDateiname = "3" Then
-            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_3.SelectedIndex + 1).ToString, "0").ToString = "1" Then
+        If VarAustauschBauteil = "3" Then
+            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_3.SelectedIndex + 1), "0") = "1" Then
                 PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
                 PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
                 PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
@@ -182,8 +177,8 @@ Partial Public Class Form_Katalog
         End If
 
 
-        If VarDateiname = "4" Then
-            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_4.SelectedIndex + 1).ToString, "0").ToString = "1" Then
+        If VarAustauschBauteil = "4" Then
+            If Variable_IniDatei.ReadString("Austauschbild", "Auswahl-" & (Auswahl_Bauteil_4.SelectedIndex + 1), "0") = "1" Then
                 PictureBox1.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-2-2.gif"))
                 PictureBox2.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-1-2.gif"))
                 PictureBox3.Image = System.Drawing.Bitmap.FromFile(IO.Path.GetFullPath(VarVerzeichnis & "\Bild-3-2.gif"))
@@ -339,7 +334,7 @@ Partial Public Class Form_Katalog
         ' Phi is the entry for the chosen combination minus the base entry "0-0-0-0", both stored
         ' in thousandths. Example: entries 85 and 20 give 0.085 - 0.020 = 0.065. The same
         ' difference is formed again for each group's display below.
-        VB_Bauteil_Phi = (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000)
+        VB_Bauteil_Phi = (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000)
 
 
         ' Einlesen der Phi-Art aus der Ini-Datei:
@@ -363,7 +358,7 @@ Partial Public Class Form_Katalog
                 GroupPhi1.Visible = True
                 ' FormatNumber with -1 digits takes the number of decimals from the regional
                 ' settings.
-                Phi_Wert1.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert1.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Text1_1.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
                 Phi_Text2_1.Text = IniFile_Phi.ReadString("Phi", "Text2-" & strAbfrage, "")
                 Phi_Text3_1.Text = IniFile_Phi.ReadString("Phi", "Text3-" & strAbfrage, "")
@@ -374,20 +369,20 @@ Partial Public Class Form_Katalog
                 ' each of these cases, and every case that uses it must set both.
                 Label_Art_1.Text = "Gleiche Detailausbildung wie DIN 4108 Bbl. 2"
                 Label_Art_2.Text = "Wärmebrückenverlust- koeffizient nach DIN EN ISO 10211-2"
-                Phi_Wert2.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert2.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Text1_2.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
             Case 3
                 ' -- bei WSG und Rollladenkasten:
                 GroupPhi3.Visible = True
-                Phi_Wert3.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert3.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 ' Vorgabe_Phi comes from section Allgemein, not Phi, so it is the same for every
                 ' combination of this detail. Here it is divided by 1000 like the Wert entries.
                 Phi_Wert3Norm.Text = (IniFile_Phi.ReadSingle("Allgemein", "Vorgabe_Phi", "0") / 1000)
             Case 4
                 ' --- bei Fensterverlust auf der Ebene eines Fensters:
                 GroupPhi4.Visible = True
-                Phi_Wert4.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
-                Phi_Wert4_2.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert4.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
+                Phi_Wert4_2.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Wert4Norm.Text = IniFile_Phi.ReadSingle("Allgemein", "Vorgabe_Phi", "0") / 1000
                 Phi_Text1_4.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
             Case 5
@@ -395,26 +390,26 @@ Partial Public Class Form_Katalog
                 GroupPhi2.Visible = True
                 Label_Art_1.Text = "Gleiche Detailausbildung wie DIN 4108 Bbl. 2"
                 Label_Art_2.Text = "Wärmebrückenverlust- koeffizient nach DIN EN ISO 10211-2"
-                Phi_Wert2.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert2.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Text1_2.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
             Case 6
                 ' -- Bagatell:
                 GroupPhi2.Visible = True
                 Label_Art_1.Text = "Bagatellregelung: Nachweis der Gleichwertigkeit entfällt"
                 Label_Art_2.Text = "Wärmebrückenverlust- koeffizient"
-                Phi_Wert2.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert2.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Text1_2.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
             Case 7
                 ' -- nicht im Beiblatt 2 enthalten:
                 GroupPhi2.Visible = True
                 Label_Art_1.Text = "Detail nicht im DIN 4108 Beiblatt 2 enthalten"
                 Label_Art_2.Text = "Wärmebrückenverlust- koeffizient"
-                Phi_Wert2.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert2.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Text1_2.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
             Case 9
                 ' -- fehlerhafte Detailausbildung:
                 GroupPhi9.Visible = True
-                Phi_Wert9.Text = FormatNumber((CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0")) / 1000) - (CSng(IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0")) / 1000), -1)
+                Phi_Wert9.Text = FormatNumber((IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & strAbfrage, "0") / 1000) - (IniFile_Phi.ReadSingle("Phi", "Wert-Variable-" & "0-0-0-0", "0") / 1000), -1)
                 Phi_Text1_9.Text = IniFile_Phi.ReadString("Phi", "Text1-" & strAbfrage, "")
         End Select
 
