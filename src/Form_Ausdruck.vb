@@ -29,12 +29,6 @@ Public Class Form_Ausdruck
     Dim VB_Bauteil_Lambda_Variable_4(10) As Single   'Variable für Systemzahl
     Dim VB_Bauteil_Dicke_Variable_4(10) As Single    'Variable für Systemzahl
 
-    ''' <summary>
-    ''' Holds the page kind as a string. "0" means overview; any value above 0 means a data sheet.
-    ''' </summary>
-    Dim VB_Nr As String                              'Nummer der jeweiligen Wärmebrücke
-
-    Private m_intCurrentPage As Integer               ' Internal record of current page
     Dim VB_UWert_1 As Single                         'Variable U1 für Betrachtung in der Rückseite
     Dim VB_UWert_2 As Single                         'Variable U2 für Betrachtung in der Rückseite
     ''' <summary>
@@ -68,7 +62,7 @@ Public Class Form_Ausdruck
 
             'Variablen Baustoff auslesen
             For i = 1 To 8
-                VB_Bauteil_Name(i) = VB_Datei_Einstellungen.ReadString("Bauteil", "Name-" & i, "").ToString
+                VB_Bauteil_Name(i) = VB_Datei_Einstellungen.ReadString("Bauteil", "Name-" & i, "")
                 ' Numeric values are stored times 1000 in the file, e.g. 2100 → 2.1.
                 VB_Bauteil_Dichte(i) = VB_Datei_Einstellungen.ReadSingle("Bauteil", "Dichte-" & i, "0") / 1000
                 VB_Bauteil_Lambda(i) = VB_Datei_Einstellungen.ReadSingle("Bauteil", "Lambda-" & i, "0") / 1000
@@ -77,7 +71,7 @@ Public Class Form_Ausdruck
 
             'Variable ausw. Baustoffe aus BauteilDaten.dat für Variable 1 auslesen
             For i = 1 To 15
-                VB_Bauteil_Name_Variable_1(i) = VB_Datei_Einstellungen.ReadString("Variable-1", "Name-Variable-" & i, "").ToString
+                VB_Bauteil_Name_Variable_1(i) = VB_Datei_Einstellungen.ReadString("Variable-1", "Name-Variable-" & i, "")
                 VB_Bauteil_Dichte_Variable_1(i) = VB_Datei_Einstellungen.ReadSingle("Variable-1", "Dichte-Variable-" & i, "0") / 1000
                 VB_Bauteil_Lambda_Variable_1(i) = VB_Datei_Einstellungen.ReadSingle("Variable-1", "Lambda-Variable-" & i, "0") / 1000
                 VB_Bauteil_Dicke_Variable_1(i) = VB_Datei_Einstellungen.ReadSingle("Variable-1", "Dicke-Variable-" & i, "0") / 1000
@@ -85,9 +79,9 @@ Public Class Form_Ausdruck
 
             'Variable ausw. Baustoffe aus BauteilDaten.dat für Variable 2 auslesen
             For i = 1 To 10
-                VB_Bauteil_Name_Variable_2(i) = VB_Datei_Einstellungen.ReadString("Variable-2", "Name-Variable-" & i, "").ToString
-                VB_Bauteil_Name_Variable_3(i) = VB_Datei_Einstellungen.ReadString("Variable-3", "Name-Variable-" & i, "").ToString
-                VB_Bauteil_Name_Variable_4(i) = VB_Datei_Einstellungen.ReadString("Variable-4", "Name-Variable-" & i, "").ToString
+                VB_Bauteil_Name_Variable_2(i) = VB_Datei_Einstellungen.ReadString("Variable-2", "Name-Variable-" & i, "")
+                VB_Bauteil_Name_Variable_3(i) = VB_Datei_Einstellungen.ReadString("Variable-3", "Name-Variable-" & i, "")
+                VB_Bauteil_Name_Variable_4(i) = VB_Datei_Einstellungen.ReadString("Variable-4", "Name-Variable-" & i, "")
 
                 VB_Bauteil_Dichte_Variable_2(i) = VB_Datei_Einstellungen.ReadSingle("Variable-2", "Dichte-Variable-" & i, "0") / 1000
                 VB_Bauteil_Dichte_Variable_3(i) = VB_Datei_Einstellungen.ReadSingle("Variable-3", "Dichte-Variable-" & i, "0") / 1000
@@ -129,40 +123,40 @@ Public Class Form_Ausdruck
                 ' the row of the variant table. Example: BaustofftabellenNr 3 with Auswahl_1 = 2
                 ' puts row 2 of Variable-1 into slot 3. A slot number outside 0–8 throws and is
                 ' caught, which skips the remaining variables but keeps replacements already made.
-                VB_Bauteil_Name(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Name_Variable_1(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dichte(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dichte_Variable_1(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Lambda(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Lambda_Variable_1(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dicke(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dicke_Variable_1(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Name(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Name_Variable_1(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dichte(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dichte_Variable_1(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Lambda(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Lambda_Variable_1(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dicke(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dicke_Variable_1(CInt(VB_Variable_Baustoffzeile))
             End If
 
             If VB_Variable_Anzahl >= 2 Then
                 VB_Variable_Baustofftabelle = VB_Datei_Einstellungen.ReadLong("Variable-2", "BaustofftabellenNr", 1)
                 VB_Variable_Baustoffzeile = Auswahl_2
 
-                VB_Bauteil_Name(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Name_Variable_2(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dichte(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dichte_Variable_2(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Lambda(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Lambda_Variable_2(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dicke(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dicke_Variable_2(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Name(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Name_Variable_2(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dichte(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dichte_Variable_2(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Lambda(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Lambda_Variable_2(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dicke(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dicke_Variable_2(CInt(VB_Variable_Baustoffzeile))
             End If
 
             If VB_Variable_Anzahl >= 3 Then
                 VB_Variable_Baustofftabelle = VB_Datei_Einstellungen.ReadLong("Variable-3", "BaustofftabellenNr", 1)
                 VB_Variable_Baustoffzeile = Auswahl_3
 
-                VB_Bauteil_Name(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Name_Variable_3(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dichte(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dichte_Variable_3(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Lambda(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Lambda_Variable_3(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dicke(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dicke_Variable_3(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Name(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Name_Variable_3(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dichte(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dichte_Variable_3(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Lambda(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Lambda_Variable_3(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dicke(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dicke_Variable_3(CInt(VB_Variable_Baustoffzeile))
             End If
 
             If VB_Variable_Anzahl >= 4 Then
                 VB_Variable_Baustofftabelle = VB_Datei_Einstellungen.ReadLong("Variable-4", "BaustofftabellenNr", 1)
                 VB_Variable_Baustoffzeile = Auswahl_4
 
-                VB_Bauteil_Name(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Name_Variable_4(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dichte(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dichte_Variable_4(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Lambda(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Lambda_Variable_4(CInt(VB_Variable_Baustoffzeile))
-                VB_Bauteil_Dicke(CInt(CSng(VB_Variable_Baustofftabelle))) = VB_Bauteil_Dicke_Variable_4(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Name(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Name_Variable_4(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dichte(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dichte_Variable_4(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Lambda(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Lambda_Variable_4(CInt(VB_Variable_Baustoffzeile))
+                VB_Bauteil_Dicke(CInt(VB_Variable_Baustofftabelle)) = VB_Bauteil_Dicke_Variable_4(CInt(VB_Variable_Baustoffzeile))
             End If
         Catch ex As Exception
             ' Bauteildaten fehlen bzw. können nicht ausgelesen werden
@@ -176,17 +170,17 @@ Public Class Form_Ausdruck
     ''' </summary>
     Private Sub U_Wert_Fuellen(ByVal WB_Verzeichnis As String)
         Dim VB_Datei_Einstellungen As New Waermebrueckenkatalog.IniReader(My.Application.Info.DirectoryPath & "\Daten\DIN\" & WB_Verzeichnis & "\BauteilDaten.dat")
-        Dim VB_Bauteil_Dicke_1 As Single
-        Dim VB_Bauteil_Dicke_2 As Single
+        Dim VB_Widerstand_1 As Single
+        Dim VB_Widerstand_2 As Single
         Dim i As Single
 
         Try
             ' Starts the thermal resistance sum with the surface resistances RSI + RSE, stored
             ' times 1000 (e.g. 130 + 40 → 0.17).
-            VB_Bauteil_Dicke_1 = (System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-1", "UWert-RSI", 0)) + System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-1", "UWert-RSE", 0))) / 1000
+            VB_Widerstand_1 = (System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-1", "UWert-RSI", 0)) + System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-1", "UWert-RSE", 0))) / 1000
             ' If no surface resistances are given, the sum is 0 and the U-value is set to 0, which
             ' suppresses the U line on the sheet.
-            If VB_Bauteil_Dicke_1 > 0 Then
+            If VB_Widerstand_1 > 0 Then
                 'Lese den Wert von den Positionen 1-8 ein.
                 For i = 1 To 8
                     If VB_Datei_Einstellungen.ReadString("UWert-1", "UWert-Wert-" & i, 0) = "1" Then
@@ -195,26 +189,26 @@ Public Class Form_Ausdruck
                         ' 0.04 (0.24 / 0.04 = 6.0) gives R = 6.17, so U = 1 / 6.17 ≈ 0.16. A
                         ' flagged layer with λ 0 and a nonzero thickness makes the Single sum
                         ' infinite, giving U = 0.
-                        VB_Bauteil_Dicke_1 = VB_Bauteil_Dicke_1 + (VB_Bauteil_Dicke(i) / 1000) / VB_Bauteil_Lambda(i)
+                        VB_Widerstand_1 = VB_Widerstand_1 + (VB_Bauteil_Dicke(i) / 1000) / VB_Bauteil_Lambda(i)
                     End If
                 Next i
                 ' FormatNumber returns a string rounded to two decimals in the current culture. It
                 ' is converted back to Single on assignment.
-                VB_UWert_1 = FormatNumber(1 / VB_Bauteil_Dicke_1, 2)
+                VB_UWert_1 = FormatNumber(1 / VB_Widerstand_1, 2)
 
             Else
                 VB_UWert_1 = 0
             End If
 
-            VB_Bauteil_Dicke_2 = (System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-2", "UWert-RSI", 0)) + System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-2", "UWert-RSE", 0))) / 1000
-            If VB_Bauteil_Dicke_2 > 0 Then
+            VB_Widerstand_2 = (System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-2", "UWert-RSI", 0)) + System.Convert.ToSingle(VB_Datei_Einstellungen.ReadString("UWert-2", "UWert-RSE", 0))) / 1000
+            If VB_Widerstand_2 > 0 Then
                 'Lese den Wert von den Positionen 1-8 ein.
                 For i = 1 To 8
                     If VB_Datei_Einstellungen.ReadString("UWert-2", "UWert-Wert-" & i, 0) = "1" Then
-                        VB_Bauteil_Dicke_2 = VB_Bauteil_Dicke_2 + (VB_Bauteil_Dicke(i) / 1000) / VB_Bauteil_Lambda(i)
+                        VB_Widerstand_2 = VB_Widerstand_2 + (VB_Bauteil_Dicke(i) / 1000) / VB_Bauteil_Lambda(i)
                     End If
                 Next i
-                VB_UWert_2 = FormatNumber(1 / VB_Bauteil_Dicke_2, 2)
+                VB_UWert_2 = FormatNumber(1 / VB_Widerstand_2, 2)
             Else
                 VB_UWert_2 = 0
             End If
@@ -351,7 +345,7 @@ Public Class Form_Ausdruck
     ''' Only sets the title and starts the timer. Building the document on the first tick lets the
     ''' form appear before the slow generation begins.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Ausdruck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Resources.Form_Ausdruck
 
         Timer1.Start()
@@ -369,7 +363,6 @@ Public Class Form_Ausdruck
             Dim k As Single
             Dim z As Integer
 
-            i = 1
             ' Clears slots 1–100 so entries from an earlier run do not print again.
             For i = 1 To 100
                 WB_Druck(i).Bezeichnung = ""
@@ -488,10 +481,9 @@ Public Class Form_Ausdruck
             VB_Text_Laenge = "Bauteillänge: " & Laenge & " m"
             VB_Text_Seite = "Seite " & Seitennummer
             VB_Buerozeile = VB_Allgemein.Buerozeile
-            VB_Nr = NR
 
             ' NR arrives as text, e.g. "0" or "3", and is compared numerically here.
-            Select Case VB_Nr
+            Select Case NR
                 Case 0
                     Dim g As C1.C1Preview.RenderGraphics
                     g = New C1.C1Preview.RenderGraphics()
@@ -574,7 +566,7 @@ Public Class Form_Ausdruck
 
                     ' The bridge ID is the directory name. It must hold BauteilDaten.dat,
                     ' BauteilDaten.rtf and Bild-1.gif to Bild-3.gif.
-                    Dim xBaustoffe_Vorlage_Pfad As String = My.Application.Info.DirectoryPath & "\" & "Daten" & "\" & "DIN" & "\" & WB_Verzeichnis
+                    Dim VB_Detail_Pfad As String = My.Application.Info.DirectoryPath & "\Daten\DIN\" & WB_Verzeichnis
                     Dim VB_Einstellungen As New Waermebrueckenkatalog.IniReader(My.Application.Info.DirectoryPath & "\Daten\DIN\" & WB_Verzeichnis & "\BauteilDaten.dat")
                     Dim VB_Variable_WB_Nummer As String
                     Dim VB_Variable_WB_Bauteil_1 As String
@@ -590,10 +582,10 @@ Public Class Form_Ausdruck
 
                     ' WB_Nummer is the catalogue index, not the page position.
                     VB_Variable_WB_Nummer = "Wärmebrückenkatalog Datenblatt Nr.: " & WB_Nummer
-                    VB_Variable_WB_Bauteil_1 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-1", "").ToString
-                    VB_Variable_WB_Bauteil_2 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-2", "").ToString
-                    VB_Variable_WB_Bauteil_3 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-3", "").ToString
-                    VB_Variable_WB_Bauteil_4 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-4", "").ToString
+                    VB_Variable_WB_Bauteil_1 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-1", "")
+                    VB_Variable_WB_Bauteil_2 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-2", "")
+                    VB_Variable_WB_Bauteil_3 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-3", "")
+                    VB_Variable_WB_Bauteil_4 = VB_Einstellungen.ReadString("Allgemein", "Bauteilname-4", "")
 
                     ' Used only to turn the RTF file into plain text. It is never shown. LoadFile
                     ' throws if the file is missing, which drops the sheet with a message.
@@ -723,7 +715,7 @@ Public Class Form_Ausdruck
 
 
                     'Zeichnungsbilder einfügen
-                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-2.gif"))
+                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(VB_Detail_Pfad & "\Bild-2.gif"))
                         g.Graphics.DrawImage(Bild, 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
                     End Using
                     ' Layout grid: a large drawing at 80–200 × 50–162 mm, then three 60 × 56 mm
@@ -731,12 +723,12 @@ Public Class Form_Ausdruck
                     ' text and Bild-3.
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 80 * Spalte, 50 * Zeile, 120 * Spalte, 112 * Zeile)
 
-                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-1.gif"))
+                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(VB_Detail_Pfad & "\Bild-1.gif"))
                         g.Graphics.DrawImage(Bild, 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
                     End Using
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 20 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
 
-                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(xBaustoffe_Vorlage_Pfad & "\" & "Bild-3.gif"))
+                    Using Bild As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(VB_Detail_Pfad & "\Bild-3.gif"))
                         g.Graphics.DrawImage(Bild, 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
                     End Using
                     g.Graphics.DrawRectangle(New System.Drawing.Pen(System.Drawing.Color.Black, 1), 140 * Spalte, 162 * Zeile, 60 * Spalte, 56 * Zeile)
@@ -758,12 +750,10 @@ Public Class Form_Ausdruck
                     ' Shown only for U above 0, so a component without surface resistances gets no
                     ' U line.
                     If VB_UWert_1 > 0 Then
-                        Dim VB_Zentriert1 As New System.Drawing.RectangleF(CSng(44.2 * Spalte - g.Graphics.MeasureString(VB_U_Wert_1, FontG4).Width * 0.5), 146 * Zeile, 60 * Spalte, 5 * Zeile)
                         ' Centred on 50 mm, the middle of the 20–80 mm left panel.
                         g.Graphics.DrawString(VB_U_Wert_1, FontG4, New System.Drawing.SolidBrush(Color.Black), 50 * Spalte - g.Graphics.MeasureString(VB_U_Wert_1, FontG4).Width * 0.5, 146 * Zeile)
                     End If
                     If VB_UWert_2 > 0 Then
-                        Dim VB_Zentriert2 As New System.Drawing.RectangleF(CSng(44.2 * Spalte - g.Graphics.MeasureString(VB_U_Wert_2, FontG4).Width * 0.5), 154 * Zeile, 60 * Spalte, 5 * Zeile)
                         g.Graphics.DrawString(VB_U_Wert_2, FontG4, New System.Drawing.SolidBrush(Color.Black), 50 * Spalte - g.Graphics.MeasureString(VB_U_Wert_2, FontG4).Width * 0.5, 154 * Zeile)
 
                     End If
@@ -785,78 +775,78 @@ Public Class Form_Ausdruck
                     ' mm pitch over the template image. Columns: number at 21.5 mm, name at 26 mm
                     ' (30 mm wide), density centred on 62 mm and λ centred on 74 mm. Each cell is
                     ' 8 mm high with LineLimit, so a long name loses any line that does not fit.
-                    Dim ßRectangle_1 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 65 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_2 As New System.Drawing.RectangleF(CSng(26 * Spalte), 65 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_3 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_2, FontG8).Width * 0.5), 65 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_4 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_3, FontG8).Width * 0.5), 65 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_1, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_1, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_2, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_2, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_3, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_3, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_4, VB_SF)
+                    Dim VB_Rectangle_1 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 65 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_2 As New System.Drawing.RectangleF(CSng(26 * Spalte), 65 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_3 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_2, FontG8).Width * 0.5), 65 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_4 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_3, FontG8).Width * 0.5), 65 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_1, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_1, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_2, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_2, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_3, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_3, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_4, VB_SF)
 
-                    Dim ßRectangle_5 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 73 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_6 As New System.Drawing.RectangleF(CSng(26 * Spalte), 73 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_7 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_6, FontG8).Width * 0.5), 73 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_8 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_7, FontG8).Width * 0.5), 73 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_4, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_5, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_5, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_6, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_6, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_7, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_7, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_8, VB_SF)
+                    Dim VB_Rectangle_5 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 73 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_6 As New System.Drawing.RectangleF(CSng(26 * Spalte), 73 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_7 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_6, FontG8).Width * 0.5), 73 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_8 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_7, FontG8).Width * 0.5), 73 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_4, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_5, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_5, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_6, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_6, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_7, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_7, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_8, VB_SF)
 
-                    Dim ßRectangle_9 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 81 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_10 As New System.Drawing.RectangleF(CSng(26 * Spalte), 81 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_11 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_10, FontG8).Width * 0.5), 81 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_12 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_11, FontG8).Width * 0.5), 81 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_8, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_9, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_9, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_10, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_10, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_11, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_11, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_12, VB_SF)
+                    Dim VB_Rectangle_9 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 81 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_10 As New System.Drawing.RectangleF(CSng(26 * Spalte), 81 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_11 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_10, FontG8).Width * 0.5), 81 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_12 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_11, FontG8).Width * 0.5), 81 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_8, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_9, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_9, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_10, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_10, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_11, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_11, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_12, VB_SF)
 
 
-                    Dim ßRectangle_13 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 89 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_14 As New System.Drawing.RectangleF(CSng(26 * Spalte), 89 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_15 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_14, FontG8).Width * 0.5), 89 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_16 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_15, FontG8).Width * 0.5), 89 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_12, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_13, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_13, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_14, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_14, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_15, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_15, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_16, VB_SF)
+                    Dim VB_Rectangle_13 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 89 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_14 As New System.Drawing.RectangleF(CSng(26 * Spalte), 89 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_15 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_14, FontG8).Width * 0.5), 89 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_16 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_15, FontG8).Width * 0.5), 89 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_12, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_13, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_13, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_14, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_14, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_15, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_15, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_16, VB_SF)
 
-                    Dim ßRectangle_17 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 97 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_18 As New System.Drawing.RectangleF(CSng(26 * Spalte), 97 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_19 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_18, FontG8).Width * 0.5), 97 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_20 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_19, FontG8).Width * 0.5), 97 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_16, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_17, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_17, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_18, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_18, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_19, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_19, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_20, VB_SF)
+                    Dim VB_Rectangle_17 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 97 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_18 As New System.Drawing.RectangleF(CSng(26 * Spalte), 97 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_19 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_18, FontG8).Width * 0.5), 97 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_20 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_19, FontG8).Width * 0.5), 97 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_16, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_17, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_17, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_18, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_18, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_19, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_19, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_20, VB_SF)
 
-                    Dim ßRectangle_21 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 105 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_22 As New System.Drawing.RectangleF(CSng(26 * Spalte), 105 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_23 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_22, FontG8).Width * 0.5), 105 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_24 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_23, FontG8).Width * 0.5), 105 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_20, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_21, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_21, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_22, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_22, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_23, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_23, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_24, VB_SF)
+                    Dim VB_Rectangle_21 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 105 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_22 As New System.Drawing.RectangleF(CSng(26 * Spalte), 105 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_23 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_22, FontG8).Width * 0.5), 105 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_24 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_23, FontG8).Width * 0.5), 105 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_20, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_21, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_21, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_22, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_22, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_23, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_23, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_24, VB_SF)
 
-                    Dim ßRectangle_25 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 113 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_26 As New System.Drawing.RectangleF(CSng(26 * Spalte), 113 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_27 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_26, FontG8).Width * 0.5), 113 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_28 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_27, FontG8).Width * 0.5), 113 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_24, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_25, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_25, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_26, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_26, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_27, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_27, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_28, VB_SF)
+                    Dim VB_Rectangle_25 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 113 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_26 As New System.Drawing.RectangleF(CSng(26 * Spalte), 113 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_27 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_26, FontG8).Width * 0.5), 113 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_28 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_27, FontG8).Width * 0.5), 113 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_24, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_25, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_25, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_26, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_26, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_27, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_27, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_28, VB_SF)
 
-                    Dim ßRectangle_29 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 121 * Zeile, 5 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_30 As New System.Drawing.RectangleF(CSng(26 * Spalte), 121 * Zeile, 30 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_31 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_30, FontG8).Width * 0.5), 121 * Zeile, 10 * Spalte, 8 * Zeile)
-                    Dim ßRectangle_32 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_31, FontG8).Width * 0.5), 121 * Zeile, 10 * Spalte, 8 * Zeile)
-                    g.Graphics.DrawString(VB_Name_var_28, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_29, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_29, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_30, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_30, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_31, VB_SF)
-                    g.Graphics.DrawString(VB_Name_var_31, FontG8, New System.Drawing.SolidBrush(Color.Black), ßRectangle_32, VB_SF)
+                    Dim VB_Rectangle_29 As New System.Drawing.RectangleF(CSng(21.5 * Spalte), 121 * Zeile, 5 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_30 As New System.Drawing.RectangleF(CSng(26 * Spalte), 121 * Zeile, 30 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_31 As New System.Drawing.RectangleF(CSng(62 * Spalte - g.Graphics.MeasureString(VB_Name_var_30, FontG8).Width * 0.5), 121 * Zeile, 10 * Spalte, 8 * Zeile)
+                    Dim VB_Rectangle_32 As New System.Drawing.RectangleF(CSng(74 * Spalte - g.Graphics.MeasureString(VB_Name_var_31, FontG8).Width * 0.5), 121 * Zeile, 10 * Spalte, 8 * Zeile)
+                    g.Graphics.DrawString(VB_Name_var_28, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_29, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_29, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_30, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_30, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_31, VB_SF)
+                    g.Graphics.DrawString(VB_Name_var_31, FontG8, New System.Drawing.SolidBrush(Color.Black), VB_Rectangle_32, VB_SF)
 
 
                     ' Proof box from 218 to 263 mm. Most types use five lines at a 9 mm pitch from
@@ -865,13 +855,13 @@ Public Class Form_Ausdruck
                         Case 0 'Nachweis der Gleichwertigkeit über:
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung, Font7).Width * 0.5, 220 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_2, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_2, Font4).Width * 0.5, 229 * Zeile)
-                        Case 1 '0.0.Nachweis der Gleichwertigkeit:
+                        Case 1 'Nachweis der Gleichwertigkeit:
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung, Font7).Width * 0.5, 220 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_2, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_2, Font4).Width * 0.5, 229 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_3, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_3, Font7).Width * 0.5, 238 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_4, Font8, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_4, Font8).Width * 0.5, 247 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_5, FontG9, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_5, FontG9).Width * 0.5, 256 * Zeile)
-                        Case 2 '0.1. Nachweis der Gleichwertigkeit über...
+                        Case 2 'Nachweis der Gleichwertigkeit über...
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung, Font7).Width * 0.5, 220 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_2, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_2, Font4).Width * 0.5, 229 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_3, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_3, Font7).Width * 0.5, 238 * Zeile)
@@ -888,19 +878,19 @@ Public Class Form_Ausdruck
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_6, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_6, Font4).Width * 0.5, 256 * Zeile)
                         ' Type 4 draws no text.
                         Case 4
-                        Case 5 '0.2. Nachweis der Gleichwertigkeit über...
+                        Case 5 'Nachweis der Gleichwertigkeit über...
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung, Font7).Width * 0.5, 220 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_2, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_2, Font4).Width * 0.5, 229 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_3, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_3, Font7).Width * 0.5, 238 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_4, Font8, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_4, Font8).Width * 0.5, 247 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_5, FontG9, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_5, FontG9).Width * 0.5, 256 * Zeile)
-                        Case 6 '0.3. Nachweis der Gleichwertigkeit über...
+                        Case 6 'Nachweis der Gleichwertigkeit über...
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung, Font7).Width * 0.5, 220 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_2, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_2, Font4).Width * 0.5, 229 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_3, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_3, Font7).Width * 0.5, 238 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_4, Font8, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_4, Font8).Width * 0.5, 247 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_5, FontG9, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_5, FontG9).Width * 0.5, 256 * Zeile)
-                        Case 7 '0.4. Nachweis der Gleichwertigkeit über...
+                        Case 7 'Nachweis der Gleichwertigkeit über...
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung, Font7).Width * 0.5, 220 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_2, Font4, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_2, Font4).Width * 0.5, 229 * Zeile)
                             g.Graphics.DrawString(VB_Variable_WB_Beschreibung_3, Font7, New System.Drawing.SolidBrush(Color.Black), 110 * Spalte - g.Graphics.MeasureString(VB_Variable_WB_Beschreibung_3, Font7).Width * 0.5, 238 * Zeile)
