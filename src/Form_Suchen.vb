@@ -15,7 +15,7 @@ Public Class Form_Suchen
     Private Sub Form_Suchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The flag stays 0 while the form is built, because setting ComboBoxKatalog.SelectedIndex
         ' in ComboKatalog_fuellen raises SelectedIndexChanged; the handlers only fill the table
-        ' once the flag is 1, so it is filled once, at 275, after all filters exist.
+        ' once the flag is 1, so it is filled once, below, after all filters exist.
         VB_Einlesen = 0
         Call ListboxBereich_fuellen()
         Call ListboxTyp_fuellen()
@@ -95,8 +95,8 @@ Public Class Form_Suchen
                 GroupBoxBereich.Controls.Add(CheckBoxBereich(Stelle_I))
                 With CheckBoxBereich(Stelle_I)
                     .Left = 8
-                    ' Top works out to 19 * Stelle_I, so row 1 sits at 19 and row 2 at 38.
-                    .Top = 15 + (19 * Stelle_I - 15)
+                    ' Row 1 sits at 19 and row 2 at 38.
+                    .Top = 19 * Stelle_I
                     .AutoSize = False
                     .BackColor = Color.Transparent
                     .Width = 150
@@ -110,7 +110,7 @@ Public Class Form_Suchen
             For Stelle_C = 1 To Stelle_C_Max
 
                 'Katalog Status Art
-                Art = CSng(IniFile.ReadSingle("Frame", "Frame-" & Stelle_C & "-Enabled", "1"))
+                Art = IniFile.ReadSingle("Frame", "Frame-" & Stelle_C & "-Enabled", "1")
                 ' An entry set to 0 gets a box without text, and one set to 2 gets a disabled box;
                 ' both stay unchecked, so their entries never reach the list.
                 Select Case Art
@@ -160,7 +160,7 @@ Public Class Form_Suchen
                 GroupBoxTyp.Controls.Add(CheckBoxTyp(Stelle_I))
                 With CheckBoxTyp(Stelle_I)
                     .Left = 8
-                    .Top = 15 + (19 * Stelle_I - 15)
+                    .Top = 19 * Stelle_I
                     .AutoSize = False
                     .BackColor = Color.Transparent
                     .Width = 150
@@ -173,7 +173,7 @@ Public Class Form_Suchen
             For Stelle_C = 1 To Stelle_C_Max
 
                 'Katalog Status Art
-                Art = CSng(IniFile.ReadSingle("Art", "Art-" & Stelle_C & "-Enabled", "1"))
+                Art = IniFile.ReadSingle("Art", "Art-" & Stelle_C & "-Enabled", "1")
                 Select Case Art
                     Case 0
                         '0 = nicht angezeigt
@@ -212,7 +212,7 @@ Public Class Form_Suchen
             'Den Wert Alle Kataloge immer anzeigen
             ComboBoxKatalog.Items.Add("Alle Kataloge")
             'Durchlaeuft alle Kataloge und schreibt die Vorhandenen in das Dropdownmenue
-            For Stelle_C = 1 To CSng(IniFile.ReadSingle("Allgemein", "Katalog", "1"))
+            For Stelle_C = 1 To IniFile.ReadSingle("Allgemein", "Katalog", "1")
 
                 'Katalogliste auslesen in dropdown Menue
                 ComboBoxKatalog.Items.Add(IniFile.ReadString("Katalog", "Katalog-" & Stelle_C, ""))
@@ -332,7 +332,7 @@ Public Class Form_Suchen
     End Sub
     'Verändert die Vorschaubox und die Blaubereiche
     Private Sub Tabelle_Vorschlag_Auswahl_Zeile()
-        Dim Merker, AnzahlVerzeichnis As String
+        Dim Bildordner, Bauteilverzeichnis As String
         ' SammelVariable is the product of the four Anzahl values; for example, 3, 2, 4 and 1 give
         ' 24 variants. A missing Anzahl reads as 0 and makes the product 0.
         Dim Zeilenindex, SammelVariable As Single
@@ -346,28 +346,28 @@ Public Class Form_Suchen
 
             ' The item data of the row gives the VB_NavLabel index; with no selection the index is
             ' -1 and the lookup throws into the silent Catch.
-            AnzahlVerzeichnis = VB_NavLabel(VB6.GetItemData(ListBoxAuswahl, Zeilenindex)).Verzeichnis
+            Bauteilverzeichnis = VB_NavLabel(VB6.GetItemData(ListBoxAuswahl, Zeilenindex)).Verzeichnis
 
             'Inifile eroeffnen
-            Dim IniFile As New IniReader(My.Application.Info.DirectoryPath & "\Daten\DIN\" & AnzahlVerzeichnis & "\BauteilDaten.dat")
+            Dim IniFile As New IniReader(My.Application.Info.DirectoryPath & "\Daten\DIN\" & Bauteilverzeichnis & "\BauteilDaten.dat")
 
             'Bauteilname auslesen
-            Datenbanklabel_0.Text = IniFile.ReadString("Allgemein", "Bauteilname-1", "").ToString
-            Datenbanklabel_1.Text = IniFile.ReadString("Allgemein", "Bauteilname-2", "").ToString
-            Datenbanklabel_2.Text = IniFile.ReadString("Allgemein", "Bauteilname-3", "").ToString
-            Datenbanklabel_3.Text = IniFile.ReadString("Allgemein", "Bauteilname-4", "").ToString
+            Datenbanklabel_0.Text = IniFile.ReadString("Allgemein", "Bauteilname-1", "")
+            Datenbanklabel_1.Text = IniFile.ReadString("Allgemein", "Bauteilname-2", "")
+            Datenbanklabel_2.Text = IniFile.ReadString("Allgemein", "Bauteilname-3", "")
+            Datenbanklabel_3.Text = IniFile.ReadString("Allgemein", "Bauteilname-4", "")
 
-            Merker = My.Application.Info.DirectoryPath & "\Daten\DIN\" & AnzahlVerzeichnis
+            Bildordner = My.Application.Info.DirectoryPath & "\Daten\DIN\" & Bauteilverzeichnis
 
             'Vorschaubild laden 0 kleines Symbolbild 2=Bild
-            PictureBox.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(Merker & "\Bild-2.gif"))
+            PictureBox.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(Bildordner & "\Bild-2.gif"))
 
             'Anzahl der Möglichen Varianten Berechnen
             SammelVariable = _
-                 CSng(IniFile.ReadSingle("Variable-1", "Anzahl", "0")) * _
-                 CSng(IniFile.ReadSingle("Variable-2", "Anzahl", "0")) * _
-                 CSng(IniFile.ReadSingle("Variable-3", "Anzahl", "0")) * _
-                 CSng(IniFile.ReadSingle("Variable-4", "Anzahl", "0"))
+                 IniFile.ReadSingle("Variable-1", "Anzahl", "0") * _
+                 IniFile.ReadSingle("Variable-2", "Anzahl", "0") * _
+                 IniFile.ReadSingle("Variable-3", "Anzahl", "0") * _
+                 IniFile.ReadSingle("Variable-4", "Anzahl", "0")
 
             'Groupboxinhalt ergänzen
             GroupBoxVorschau.Text = "Vorschau (" & SammelVariable & " Varianten)"
@@ -383,7 +383,7 @@ Public Class Form_Suchen
     Private Sub ButtonOeffnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOeffnen.Click
 
         Dim Zeilenindex As Single
-        Dim AnzahlVerzeichnis As String
+        Dim Bauteilverzeichnis As String
 
         Try
 
@@ -391,14 +391,14 @@ Public Class Form_Suchen
             Zeilenindex = ListBoxAuswahl.SelectedIndex
 
             'Der verweis auf das Verzeichniss in welchem die Daten gefundenwerden
-            AnzahlVerzeichnis = VB_NavLabel(VB6.GetItemData(ListBoxAuswahl, Zeilenindex)).Verzeichnis
+            Bauteilverzeichnis = VB_NavLabel(VB6.GetItemData(ListBoxAuswahl, Zeilenindex)).Verzeichnis
 
-            ' An empty directory opens no window, but the form still closes at 623.
-            If AnzahlVerzeichnis <> "" Then
+            ' An empty directory opens no window, but the form still closes below.
+            If Bauteilverzeichnis <> "" Then
 
                 'Öffnet die Zeichnung zum anzeigen der Fenstergröße, da diese schon von hier aus festgehalten werden kann
                 'Und nicht beim lesen der Daten
-                Dim NeuesFenster As New Form_Katalog(AnzahlVerzeichnis, 0, 0)
+                Dim NeuesFenster As New Form_Katalog(Bauteilverzeichnis, 0, 0)
 
                 'Ein neues Infenster erzeugen
                 NeuesFenster.MdiParent = My.Forms.Form_Zentrale
