@@ -9,7 +9,6 @@ Public Class Form_Daten_Konvertieren
     ''' </summary>
     Private Sub Form_Daten_Konvertieren_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim datei_dialog As OpenFileDialog = New OpenFileDialog
-        Dim datei_dialog_ergebnis As Boolean
         Dim ini_reader As IniReader
         Dim variable_wert As Single
 
@@ -26,9 +25,7 @@ Public Class Form_Daten_Konvertieren
         datei_dialog.Filter = "WBK-DAT Datei|*.DAT"
         datei_dialog.Title = "Wählen Sie eine Datei aus."
 
-        datei_dialog_ergebnis = datei_dialog.ShowDialog() = DialogResult.OK
-        If datei_dialog_ergebnis _
-            Then
+        If datei_dialog.ShowDialog() = DialogResult.OK Then
             ini_reader = New IniReader(datei_dialog.FileName)
             Me.Cursor = Cursors.WaitCursor
 
@@ -97,7 +94,7 @@ Public Class Form_Daten_Konvertieren
                         For variable1 As Single = 1 To 15
                             Dim desc_phi As String
                             desc_phi = variable1 & "-" & variable2 & "-" & variable3 & "-" & variable4
-                            variable_wert = CType(ini_reader.ReadSingle("Phi", "Art-" & desc_phi, "0"), Single)
+                            variable_wert = ini_reader.ReadSingle("Phi", "Art-" & desc_phi, "0")
                             ' A non-zero Art marks an entry as present; entries whose Art is
                             ' missing or 0 are skipped.
                             If variable_wert <> 0 Then

@@ -181,11 +181,11 @@ Public Class Form_Zentrale
     End Sub
 
     Private Sub Load_SideMenue()
-        Dim readXML_Sider_Menue As New XML_Lesen_Side_Menue()
+        Dim readXML_Side_Menue As New XML_Lesen_Side_Menue()
         Dim position As Single
 
         Dim reader As Xml.XmlReader = New Xml.XmlTextReader(My.Application.Info.DirectoryPath & "\NavDaten.XML")
-        readXML_Sider_Menue.XML_Nr = 0
+        readXML_Side_Menue.XML_Nr = 0
 
         With reader
             Do While .Read()
@@ -194,16 +194,16 @@ Public Class Form_Zentrale
                         If .Name = "NavTyp" Then
                             ' Each NavTyp element starts the next record number. Every other
                             ' element name sets the field that the following text node fills.
-                            readXML_Sider_Menue.XML_Nr = readXML_Sider_Menue.XML_Nr + 1
+                            readXML_Side_Menue.XML_Nr = readXML_Side_Menue.XML_Nr + 1
                         Else
-                            If .Name <> "" Then readXML_Sider_Menue.XML_Typ = .Name
+                            If .Name <> "" Then readXML_Side_Menue.XML_Typ = .Name
                         End If
 
                     Case Xml.XmlNodeType.Text
                         ' Empty text nodes are skipped and assign nothing to the current record.
                         If .Value <> "" Then
-                            readXML_Sider_Menue.XML_Wert = .Value
-                            readXML_Sider_Menue.XML_NavDaten_Zuweisen()
+                            readXML_Side_Menue.XML_Wert = .Value
+                            readXML_Side_Menue.XML_NavDaten_Zuweisen()
                         End If
 
                 End Select
@@ -236,7 +236,7 @@ Public Class Form_Zentrale
                         ' Group
                         UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items.Add()
                         UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items(UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items.Count - 1).Text = VB_NavLabel(position).Bezeichnung
-                        UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items(UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items.Count - 1).Settings.Style = CType(3, ItemStyle)
+                        UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items(UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items.Count - 1).Settings.Style = ItemStyle.Label
                         UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items(UltraExplorerBar.Groups(UltraExplorerBar.Groups.Count - 1).Items.Count - 1).Settings.AppearancesSmall.Appearance.FontData.Bold = DefaultableBoolean.True
                 End Select
 
@@ -265,11 +265,7 @@ Public Class Form_Zentrale
     End Sub
 
     Private Sub InitCreationFilterExplorerBar()
-        If True Then
-            Me.UltraExplorerBar.CreationFilter = New RemoveQuickCustomizeButtonCreationFilter()
-        Else
-            Me.UltraExplorerBar.CreationFilter = Nothing
-        End If
+        Me.UltraExplorerBar.CreationFilter = New RemoveQuickCustomizeButtonCreationFilter()
     End Sub
 
 #End Region
@@ -445,7 +441,7 @@ Public Class Form_Zentrale
 
             Select Case VB_Allgemein.Hersteller
                 Case 9
-                    Dim regkeyname As Object
+                    Dim regkeyname As String
                     Dim ProjekteOrdner, UnterOrdner, Projekt As String
                     Dim objRegistryKey As Microsoft.Win32.RegistryKey
                     regkeyname = "Software\SOLAR COMPUTER\SOLAR32.ini\EinstellungenSC"
@@ -589,7 +585,7 @@ Public Class Form_Zentrale
     Public Sub Save_Projekt_Solar_Computer()
         Try
 
-            Dim regkeyname As Object
+            Dim regkeyname As String
             Dim ProjekteOrdner, UnterOrdner, Projekt As String
             Dim objRegistryKey As Microsoft.Win32.RegistryKey
             regkeyname = "Software\SOLAR COMPUTER\SOLAR32.ini\EinstellungenSC"
@@ -807,7 +803,7 @@ Public Class Form_Zentrale
         SaveFileDialog1.ValidateNames = True
         SaveFileDialog1.ShowHelp = True
         SaveFileDialog1.DefaultExt = "WBK"
-        SaveFileDialog1.FileName = (VB_Allgemein.Projektname & ".WBK").ToString
+        SaveFileDialog1.FileName = VB_Allgemein.Projektname & ".WBK"
         SaveFileDialog1.Filter = "WBK-2006 Datei|*.WBK"
         SaveFileDialog1.FilterIndex = 1
 

@@ -58,7 +58,7 @@ Public Class Form_Zusammenstellung
                 C1FlexGrid.TextMatrix(reihe + 1, 3) = FormatNumber(VB_Bauteil_WB(reihe).Phi, 3, , , )
             Next
             ' Selects the second header row, so no entry is selected after a refresh.
-            C1FlexGrid.Row() = 1
+            C1FlexGrid.Row = 1
 
             ' ----- Berechnung abw./zul. Wärmedurchgangskoeffizient
             Dim laenge2, phi2 As Single
@@ -184,7 +184,7 @@ Public Class Form_Zusammenstellung
                 Call Alles_Aktualisieren()
                 ' After moving up, the entry has number zurordnen - 1 and so sits in grid row
                 ' zurordnen.
-                C1FlexGrid.Row = zurordnen - 1 + 1
+                C1FlexGrid.Row = zurordnen
             End If
         Catch ex As Exception
         End Try
@@ -247,8 +247,8 @@ Public Class Form_Zusammenstellung
         Try
             Dim Nachfragen As Single
             Nachfragen = MsgBox("                    Wollen Sie die Wärmebrücke löschen?                    ", MsgBoxStyle.YesNo, "Achtung!!")
-            ' 7 is the No answer, which leaves the entry as it is. Any other answer clears it.
-            If Nachfragen = 7 Then
+            ' No leaves the entry as it is. Any other answer clears it.
+            If Nachfragen = vbNo Then
             Else
                 ' The slot is only emptied, and later entries keep their numbers. An empty ID
                 ' marks the slot as free for new manual entries.
@@ -301,7 +301,7 @@ Public Class Form_Zusammenstellung
     End Sub
 
     ' ----------------------Menueinträge ohne Toobar Icons----------------------
-    Private Sub ToolStripProjektdaten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelWB.Click
+    Private Sub LabelWB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelWB.Click
         Try
             ' The label names Datei / Projektdaten when no area is set. Clicking it opens the
             ' project data, where the area is entered.
